@@ -1,0 +1,65 @@
+Partial Class RentaDex_Browser
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents frame_utente As System.Windows.Forms.GroupBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents intxrsList As System.Windows.Forms.ComboBox
+    Friend WithEvents PortBox As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelComStatus As System.Windows.Forms.Label
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents CONNLED As System.Windows.Forms.PictureBox
+    Friend WithEvents SaveFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents OpenFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ListaImmagini As System.Windows.Forms.ImageList
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents PulsanteSetupComEx As System.Windows.Forms.Button
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents GroupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Button6 As System.Windows.Forms.Button
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents ArchivesExplorer As System.Windows.Forms.TreeView
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents modlabel As System.Windows.Forms.Label
+    Friend WithEvents Tips As System.Windows.Forms.Label
+    Friend WithEvents ECULABEL As System.Windows.Forms.Label
+    Friend WithEvents Titolo As System.Windows.Forms.Label
+    Public WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Public WithEvents LinkLabel5 As System.Windows.Forms.LinkLabel
+    Public WithEvents LinkLabel6 As System.Windows.Forms.LinkLabel
+    Public WithEvents LinkLabel4 As System.Windows.Forms.LinkLabel
+    Public WithEvents LinkLabel7 As System.Windows.Forms.LinkLabel
+    Friend WithEvents stbar As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents micrologobox As System.Windows.Forms.PictureBox
+    Friend WithEvents LogoBox As System.Windows.Forms.PictureBox
+    Friend WithEvents casella3 As System.Windows.Forms.Label
+    Friend WithEvents casella8 As System.Windows.Forms.Label
+    Friend WithEvents casella7 As System.Windows.Forms.Label
+    Friend WithEvents casella6 As System.Windows.Forms.Label
+    Friend WithEvents casella5 As System.Windows.Forms.Label
+    Friend WithEvents casella4 As System.Windows.Forms.Label
+    Friend WithEvents casella2 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents casella1 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Public WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+
+End Class
