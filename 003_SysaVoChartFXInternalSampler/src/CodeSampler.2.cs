@@ -37,9 +37,10 @@ public partial class CodeSampler {
 
 		CompilerResults cr = icodecompiler.CompileAssemblyFromSource(cp, srcobject);
 
-		// Errors accumulate across compiles because the list is never cleared; any entry, warnings
-		// included, makes the build count as failed.
-		if (cr.Errors.Count > 0) {
+		// Each compile replaces the previous messages; only an error, not a warning, makes the build
+		// count as failed.
+		colErrors.Clear();
+		if (cr.Errors.HasErrors) {
             foreach (CompilerError ce in cr.Errors) {
                 colErrors.Add(ce.ErrorText);
             }
@@ -48,7 +49,8 @@ public partial class CodeSampler {
 
 		if (sAssemblyPath.Length == 0)
 			sAssemblyPath = cr.PathToAssembly;
-		return cr.CompiledAssembly;
+		// Loaded from its bytes: a later compile to the same path would otherwise get the old assembly.
+		return Assembly.Load(File.ReadAllBytes(cr.PathToAssembly));
 	}
 }
 }

@@ -192,10 +192,10 @@ public partial class CodeSampler {
 	}
 
 	internal void BuildCompleteSource() {
-		// Head and tail are added around the collected methods each time, so sCompleteSource must
-		// hold only method bodies before this call; the reset flag makes the next AddMethod start
-		// from empty.
-		sCompleteSource = GetHead() + sCompleteSource + GetTail();
+		// Head and tail are added around the collected methods once; a source already built is
+		// compiled again as it is, and the reset flag makes the next AddMethod start from empty.
+		if (CompleteSourceCLoaded || sCompleteSource == null)
+			sCompleteSource = GetHead() + sCompleteSource + GetTail();
 		CompleteSourceCLoaded = false;
 	}
 
