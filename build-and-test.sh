@@ -5,4 +5,4 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all PATH="$PWD/stubs/vbnc:$PATH"
 dotnet build All.sln -nologo -v q
 runner="$(dotnet nuget locals global-packages -l | sed 's/^[^/]*//')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
-xvfb-run -a mono "$runner" tests/*/bin/Debug/net48/*.Tests.dll -parallel none
+LD_PRELOAD="$(bash stubs/ecu/ecu.sh shim)" xvfb-run -a mono "$runner" tests/*/bin/Debug/net48/*.Tests.dll -parallel none
