@@ -379,7 +379,7 @@ Public Class Form1
         'Copia la cartella Explorer Files
         If IO.Directory.Exists(source_folder & folders_server(1) & "\") Then
             path = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & folders_server(1) & "\"
-            CopyDirectory(source_folder & folders_server(1) & " \", path, True)
+            CopyDirectory(source_folder & folders_server(1) & "\", path, True)
         End If
 
         Write_log(source_folder)
@@ -918,7 +918,7 @@ Public Class Form1
     'Function that check that a relative file name from the server stays inside the base folder
     Private Function Resta_in_cartella(ByVal base As String, ByVal relativo As String) As Boolean
         Dim base_completa As String = IO.Path.GetFullPath(base)
-        If Not base_completa.EndsWith("\") Then base_completa &= "\"
+        If Not base_completa.EndsWith(IO.Path.DirectorySeparatorChar) Then base_completa &= IO.Path.DirectorySeparatorChar
         Dim completo As String
         Try
             completo = IO.Path.GetFullPath(IO.Path.Combine(base_completa, relativo.Replace("/", "\")))
