@@ -304,6 +304,8 @@ namespace SysaVo.ChartFX.Borders
 	/// <summary>A frame around the chart in one colour (Frame draws it wider).</summary>
 	public class ImageBorder
 	{
+		public ImageBorder() { }
+
 		public ImageBorder(ImageBorderType type)
 		{
 			Type = type;
