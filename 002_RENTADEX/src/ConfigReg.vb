@@ -408,15 +408,15 @@ Module ConfigReg
     Public Sub aggiorna_utente()
 
         Dim scelta As Short = 0
-        Dim sKey As String = "SOFTWARE\BELRILINSRL\IMP6SOFT"
+        Dim sKey As String = "SOFTWARE\RENDARA\IMP6SOFT"
         Dim Sitem As String = "Username"
-        Variabili_applicazione.utente = Trim(PrendiStrRegistro(scelta, sKey, Sitem, HKEY_LOCAL_MACHINE))
+        Variabili_applicazione.utente = Trim(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\" & sKey, Sitem, ""))
         Try
             Dim InitMode As Boolean = True
             scelta = 0
-            sKey = "SOFTWARE\BELRILINSRL\IMP6SOFT"
+            sKey = "SOFTWARE\RENDARA\IMP6SOFT"
             Sitem = "InitMode2"
-            If Trim(PrendiStrRegistro(scelta, sKey, Sitem, HKEY_LOCAL_MACHINE)) = "False" Then
+            If Trim(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\" & sKey, Sitem, "")) = "False" Then
 
                 InitMode = False
             End If

@@ -1,14 +1,14 @@
 Partial Public Class TestPanel
     Inherits System.Windows.Forms.Form
 
-    Private Sub TestPanel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub TestPanel_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Polling stops before the limits are saved.
         Timer1.Enabled = False
         Timer4.Enabled = False
         salvasetuptest()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         load = True
 
         Me.Text = VarApp.nome_applicazione + " - Test Panel"

@@ -25,11 +25,11 @@ Partial Public Class I6PCS_Acquisizione
         Select Case steps
 
             Case 0 ' se non si è mai fatta la calibratura
-                fp1.BackgroundImage = My.Resources.NoAction1
-                fp2.BackgroundImage = My.Resources.NoAction1
-                fp3.BackgroundImage = My.Resources.NoAction1
-                fp4.BackgroundImage = My.Resources.NoAction1
-                fp5.BackgroundImage = My.Resources.NoAction1
+                fp1.BackgroundImage = MyResources.NoAction1
+                fp2.BackgroundImage = MyResources.NoAction1
+                fp3.BackgroundImage = MyResources.NoAction1
+                fp4.BackgroundImage = MyResources.NoAction1
+                fp5.BackgroundImage = MyResources.NoAction1
                 Label4.Visible = False
 
             Case 1
@@ -174,7 +174,7 @@ Partial Public Class I6PCS_Acquisizione
         ' One-time setup. It runs on the tick after the first warm reading, because the counter
         ' only leaves 0 once the reducer temperature reaches tcomm.
         If ContatoreScansioni = 1 Then
-            fp1.BackgroundImage = My.Resources.gear_321
+            fp1.BackgroundImage = MyResources.gear_321
             l01.Text = "   " & Languages.GetWord("CalibTempOk")
             IntX.RefreshTimer.Enabled = False
             IntX.SwitchPet()
@@ -304,7 +304,7 @@ Partial Public Class I6PCS_Acquisizione
         rpmmet.Needle.Value = Convert.ToDouble(rpm / 100)
         rpmmet.Scale.Thresholds(1).Value = 5
         rpmmet.Scale.Thresholds(2).Value = 10
-        fp2.BackgroundImage = My.Resources.gear_321
+        fp2.BackgroundImage = MyResources.gear_321
         appo = 0
         For ExSynch = 0 To ContatoreScansioni
             appo = appo + ArrayTInj(ExSynch)
@@ -401,7 +401,7 @@ Partial Public Class I6PCS_Acquisizione
         Label4.Text = ""
         rpm = IntX.iniettore_benzina.rpm.valore
 
-        fp3.BackgroundImage = My.Resources.gear_321
+        fp3.BackgroundImage = MyResources.gear_321
         rpmmet.Needle.Value = Convert.ToDouble(rpm / 100)
         rpmmet.Scale.Thresholds(1).Value = Convert.ToDouble(Variabili_applicazione.rrotminreg / 100)
         rpmmet.Scale.Thresholds(2).Value = Convert.ToDouble(Variabili_applicazione.rrotmaxreg / 100)

@@ -55,7 +55,7 @@ Partial Public Class I6PCS_Acquisizione
         For col = 0 To CalGasMinNScanCorr - 1
             ArrayTInj(col) = ArrayTInj(col + 1)
         Next col
-        fp5.BackgroundImage = My.Resources.gear_321
+        fp5.BackgroundImage = MyResources.gear_321
 
         If LPGopt.Checked Then
             ' Resets in this branch set the count to 1, so this block runs only when a run starts

@@ -45,7 +45,7 @@ Partial Public Class I6PCS_Acquisizione
         eseguito.Text = Int(100 / (CalGasRegNScanCorr / ContatoreScansioni)) & "%"
         ProgressBar1.Value = Int(100 / (CalGasRegNScanCorr / ContatoreScansioni))
 
-        fp4.BackgroundImage = My.Resources.gear_321
+        fp4.BackgroundImage = MyResources.gear_321
 
         Call testtimes(True)
 
@@ -234,7 +234,7 @@ Partial Public Class I6PCS_Acquisizione
     End Sub
 
     Private Sub Acquisizione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Icon = VarApp.Variabili_applicazione.VarApp.Icon
+        Me.Icon = Variabili_applicazione.VarApp.Icon
 
         Me.Text = Languages.GetWord("Calibration") & " on " & IntX.ECU.identita.valore
 
@@ -386,11 +386,11 @@ Partial Public Class I6PCS_Acquisizione
 
         IntegratoreGas2 = 0
 
-        fp1.BackgroundImage = My.Resources.NoAction1
-        fp2.BackgroundImage = My.Resources.NoAction1
-        fp3.BackgroundImage = My.Resources.NoAction1
-        fp4.BackgroundImage = My.Resources.NoAction1
-        fp5.BackgroundImage = My.Resources.NoAction1
+        fp1.BackgroundImage = MyResources.NoAction1
+        fp2.BackgroundImage = MyResources.NoAction1
+        fp3.BackgroundImage = MyResources.NoAction1
+        fp4.BackgroundImage = MyResources.NoAction1
+        fp5.BackgroundImage = MyResources.NoAction1
         ProgressBar1.Visible = True
         l01.Text = ""
         L11.Text = ""
@@ -439,11 +439,11 @@ Partial Public Class I6PCS_Acquisizione
         Timer1.Enabled = False
         messaggio.Text = Languages.GetWord("CalibProcInterr")
         IntX.SwitchPet()
-        fp1.BackgroundImage = My.Resources.NoAction1
-        fp2.BackgroundImage = My.Resources.NoAction1
-        fp3.BackgroundImage = My.Resources.NoAction1
-        fp4.BackgroundImage = My.Resources.NoAction1
-        fp5.BackgroundImage = My.Resources.NoAction1
+        fp1.BackgroundImage = MyResources.NoAction1
+        fp2.BackgroundImage = MyResources.NoAction1
+        fp3.BackgroundImage = MyResources.NoAction1
+        fp4.BackgroundImage = MyResources.NoAction1
+        fp5.BackgroundImage = MyResources.NoAction1
         l01.Text = ""
         L11.Text = ""
         L12.Text = ""

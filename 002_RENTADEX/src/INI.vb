@@ -15,7 +15,7 @@ Module INI
         tr = New StreamWriter(StrFile)
 
         ' INIOpen reads these four header lines and discards them. They only describe the file.
-        tr.WriteLine(nome_applicazione + " - Ini file")
+        tr.WriteLine(VarApp.nome_applicazione + " - Ini file")
         tr.WriteLine(StrFile)
         tr.WriteLine(Format(Now, "dd/MM/yyyy"))
         tr.WriteLine(Format(Now, "hh:mm:ss"))

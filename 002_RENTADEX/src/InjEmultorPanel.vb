@@ -660,7 +660,7 @@ Public Class InjEmultorPanel
                 If Mid(RENTADEX.IntX.ToBinary(RENTADEX.IntX.iniettore_benzina.presenza.valore), 3 + (6 - i), 1) = 1 Then
                     x.backgroundimage = My.Resources.Resources.OK1
                 Else
-                    x.backgroundimage = My.Resources.Resource2.decline
+                    x.backgroundimage = My.Resources.grafica_bottoni.decline
                 End If
         End Select
 

@@ -352,7 +352,7 @@ Partial Public Class RentaDex_Setwin
                 IntX.RefreshTimer.Enabled = True
             Else
                 errorflag = True
-                MsgBox(Languages.GetWord("needsensselect"), MsgBoxStyle.Critical, VarApp.Variabili_applicazione.VarApp.nome_applicazione)
+                MsgBox(Languages.GetWord("needsensselect"), MsgBoxStyle.Critical, Variabili_applicazione.VarApp.nome_applicazione)
             End If
         End If
     End Sub

@@ -37,7 +37,9 @@ Partial Public Class RentaDex_Browser
     ''' </summary>
     Private Sub I6PCS_Browser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         INI.INISave()
-        Application.Exit()
+        ' Application.Exit closes this window again (reason ApplicationExitCall); under Mono it has
+        ' no guard against being re-entered from here.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
 

@@ -302,7 +302,7 @@ ERRORE:
         If VarApp.versione = "NITRO OXID" Then
             PictureSystem.Image = VarApp.highligt
         Else
-            PictureSystem.Image = My.Resources.Resource1.A4_highligt_ecu
+            PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_ecu
         End If
         linklabels(True)
         item_menu(LinkLabel1, "Switching", PictureBox1, 14)
@@ -322,7 +322,7 @@ ERRORE:
         If VarApp.versione = "NITRO OXID" Then
             PictureSystem.Image = VarApp.highligt_rail
         Else
-            PictureSystem.Image = My.Resources.Resource1.A4_highligt_rail
+            PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_rail
         End If
 
         linklabels(True)
@@ -344,7 +344,7 @@ ERRORE:
         If VarApp.versione = "NITRO OXID" Then
             PictureSystem.Image = VarApp.highligt_ecu
         Else
-            PictureSystem.Image = My.Resources.Resource1.A4_highligt_ecu
+            PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_ecu
         End If
 
         item_menu(LinkLabel1, "Identity", PictureBox1, 27)
@@ -411,7 +411,7 @@ ERRORE:
         If VarApp.versione = "NITRO OXID" Then
             PictureSystem.Image = VarApp.highligt_rail
         Else
-            PictureSystem.Image = My.Resources.Resource1.A4_highligt_rail
+            PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_rail
         End If
 
         item_menu(LinkLabel1, "Basemap", PictureBox1, 18)
@@ -447,7 +447,7 @@ ERRORE:
         If VarApp.versione = "NITRO OXID" Then
             PictureSystem.Image = VarApp.highligt_petrol
         Else
-            PictureSystem.Image = My.Resources.Resource1.A4_highligt_petrol
+            PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_petrol
         End If
         Titolo.Tag = "Feed System Petrol"
         Tips.Tag = "Choose a option"

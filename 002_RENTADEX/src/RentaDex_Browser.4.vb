@@ -6,11 +6,6 @@ Imports System.Threading
 Partial Public Class RentaDex_Browser
     Inherits System.Windows.Forms.Form
 
-    Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" _
-        (ByVal hWnd As Integer, ByVal lpOperation As String, _
-         ByVal lpFile As String, ByVal lpParameters As String, _
-         ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-
     Sub menu_drive(ByVal senderx As String)
         Dim indietro As String
 
@@ -77,7 +72,7 @@ Partial Public Class RentaDex_Browser
                         PictureSystem.Image = VarApp.highligt_ecu
 
                     Else
-                        PictureSystem.Image = My.Resources.Resource1.A4_highligt_ecu
+                        PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_ecu
                     End If
 
                     settarget = "diagnosi"
@@ -97,7 +92,7 @@ Partial Public Class RentaDex_Browser
                     If VarApp.versione = "NITRO OXID" Then
                         PictureSystem.Image = VarApp.highligt
                     Else
-                        PictureSystem.Image = My.Resources.Resource1.A4_highligt_ecu
+                        PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_ecu
                     End If
 
                 Case "Level indication"
@@ -107,7 +102,7 @@ Partial Public Class RentaDex_Browser
                     If VarApp.versione = "NITRO OXID" Then
                         PictureSystem.Image = VarApp.highligt_sl
                     Else
-                        PictureSystem.Image = My.Resources.Resource1.A4_highligt_sl
+                        PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_sl
                     End If
 
                 Case "Acoustic support"
@@ -169,7 +164,7 @@ Partial Public Class RentaDex_Browser
                     If VarApp.versione = "NITRO OXID" Then
                         PictureSystem.Image = VarApp.highligt_reduc
                     Else
-                        PictureSystem.Image = My.Resources.Resource1.A4_highligt_reduc
+                        PictureSystem.Image = My.Resources.grafica_auto.A4_highligt_reduc
                     End If
                     settarget = "ridutt"
                     setwinopen()
@@ -433,7 +428,7 @@ Partial Public Class RentaDex_Browser
                 Button3.Enabled = False
                 Button5.Enabled = False
                 stbar.Text = stbar.Text + vbCrLf + "Off Line"
-                PulsanteSetupComEx.Image = My.Resources.Connect
+                PulsanteSetupComEx.Image = My.Resources.grafica_bottoni.Connect
                 Button11.Enabled = False
                 ' The identity is replaced by the no-ECU text on every offline tick. The Idle
                 ' title above then shows that text.

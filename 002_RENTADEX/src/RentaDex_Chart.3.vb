@@ -279,7 +279,7 @@ Partial Public Class RentaDex_Chart
         aggiorna_mappabase_da_grafico()
 
     End Sub
-    Function ApplicaFunzione2(ByVal ARG1 As Object, ByVal vmn) As Integer
+    Function ApplicaFunzione2(ByVal ARG1 As Object, ByVal vmn As Object) As Integer
         Dim perc As Boolean
 
         If Mid(ARG1, Len(ARG1), 1) = "%" Then

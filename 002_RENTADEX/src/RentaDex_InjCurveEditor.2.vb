@@ -16,7 +16,7 @@ Partial Public Class RentaDex_InjCurveEditor
         Call IntX.LeggiSetupTaratura()
         Call IntX.LeggiSetupIniettoreGas()
 
-        Call basemapdata_refresh()
+        Call RentaDex_Chart.basemapdata_refresh()
 
         ' If any read value is outside a slider's range, the setter throws and the remaining
         ' sliders keep their designer values.

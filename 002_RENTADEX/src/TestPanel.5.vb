@@ -27,7 +27,7 @@ Partial Public Class TestPanel
         mese_modificato = False
         ' The settings file sits next to the executable and is read line by line in a fixed order,
         ' so inserting or removing a line shifts every value after it.
-        fileiniziale = My.Application.Info.DirectoryPath & "\" & nome_applicazione & ".tsp"
+        fileiniziale = My.Application.Info.DirectoryPath & "\" & VarApp.nome_applicazione & ".tsp"
         If File.Exists(fileiniziale) Then
             Dim fp1 As StreamReader
             fp1 = New StreamReader(fileiniziale)
@@ -165,7 +165,7 @@ Partial Public Class TestPanel
         ' The name has one-second resolution; two logs for the same unit in the same second go to
         ' the same path, and this StreamWriter constructor overwrites an existing file.
         fpathlog = New StreamWriter(My.Application.Info.DirectoryPath & "\Test\USB\" & Now.Year & " " & Now.Month & "\" & Stato & " " & Format(Now, "ddMMyy_HHmmss") & " su " & Me.TextBox7.Text & Me.TextBox8.Text & ".txt")
-        fpathlog.WriteLine(nome_applicazione & " - Test Logs Generator")
+        fpathlog.WriteLine(VarApp.nome_applicazione & " - Test Logs Generator")
         fpathlog.WriteLine(Format(Now, "dd/MM/yyyy"))
         fpathlog.WriteLine(Format(Now, "HH:mm:ss"))
         fpathlog.WriteLine("")
@@ -209,7 +209,7 @@ Partial Public Class TestPanel
         End If
 
         fpathlog = New StreamWriter(My.Application.Info.DirectoryPath & "\Test\Sensore Pressione\" & Now.Year & " " & Now.Month & "\" & Stato & " " & Format(Now, "ddMMyy_HHmmss") & " su sensore " & tipo_sensore & " " & Me.TextBox7.Text & Me.TextBox8.Text & ".txt")
-        fpathlog.WriteLine(nome_applicazione & " - Test Logs Generator")
+        fpathlog.WriteLine(VarApp.nome_applicazione & " - Test Logs Generator")
         fpathlog.WriteLine(Format(Now, "dd/MM/yyyy"))
         fpathlog.WriteLine(Format(Now, "HH:mm:ss"))
         fpathlog.WriteLine("")
@@ -231,7 +231,7 @@ Partial Public Class TestPanel
     Public Sub aggiorna_idpro_senspress()
         Dim stringsetup As String
         Dim fileiniziale As String
-        fileiniziale = My.Application.Info.DirectoryPath & "\" & nome_applicazione & ".tsp"
+        fileiniziale = My.Application.Info.DirectoryPath & "\" & VarApp.nome_applicazione & ".tsp"
         If Not File.Exists(fileiniziale) Then
             ' With no settings file, the counter shows "0000" and the stored counters keep their
             ' current values.

@@ -452,10 +452,10 @@ Partial Public Class TestPanel
 
 
         durata = (MS / 1000)
-        tprimo = Timer
+        tprimo = DateAndTime.Timer
         t2 = 0
         Do While t2 < durata
-            t2 = (Timer - tprimo)
+            t2 = (DateAndTime.Timer - tprimo)
         Loop
 
 

@@ -50,10 +50,10 @@ Public Class XLCViewer
         LoadXLC(TARGETFILE)
         If Variabili_applicazione.WIZMODE = True Then
             Button3.Visible = True
-            Button10.BackgroundImage = My.Resources.OK
-            If WStep = 10 Then Button1.BackgroundImage = My.Resources.decline
+            Button10.BackgroundImage = My.Resources.Resources.OK
+            If WStep = 10 Then Button1.BackgroundImage = My.Resources.Resources.decline
         Else
-            Button10.BackgroundImage = My.Resources.Writeecu
+            Button10.BackgroundImage = My.Resources.Resources.Writeecu
         End If
         ' Cleared after loading, so the closing prompt only reacts to changes made after this
         ' point.

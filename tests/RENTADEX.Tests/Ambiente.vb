@@ -1,0 +1,36 @@
+Imports System.IO
+
+''' <summary>
+''' What the tests set up once per run: a registry folder of their own (Mono's managed registry
+''' reads MONO_REGISTRY_PATH when it is first used) and a temporary folder.
+''' </summary>
+Module Ambiente
+
+    Public ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "rentadex-tests-" & Guid.NewGuid().ToString("N"))
+
+    Sub New()
+        Directory.CreateDirectory(Path.Combine(Cartella, "registry"))
+        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Cartella, "registry"))
+    End Sub
+
+    ''' <summary>
+    ''' The key the login and the batch command INIT write under HKEY_LOCAL_MACHINE.
+    ''' </summary>
+    Public Function ChiaveUtente() As Microsoft.Win32.RegistryKey
+        Return My.Computer.Registry.LocalMachine.CreateSubKey("SOFTWARE\RENDARA\IMP6SOFT")
+    End Function
+
+    ''' <summary>
+    ''' Handles the window events until the condition holds or the seconds pass.
+    ''' </summary>
+    Public Function Attendi(ByVal condizione As Func(Of Boolean), ByVal secondi As Integer) As Boolean
+        Dim tempo As Stopwatch = Stopwatch.StartNew()
+        Do Until condizione()
+            If tempo.Elapsed.TotalSeconds > secondi Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+End Module
