@@ -245,7 +245,7 @@ Partial Public Class I6PCS_Acquisizione
                 Catch : End Try
 
                 L41.Text = "   Ref.    : " & Format(TInjMinimo / 10, "0.0") + " ms"
-                L42.Text = "   T.inj : " & Format(TInjMinimo / 10, "0.0") + " ms"
+                L42.Text = "   T.inj : " & Format(TInjMinimoGas / 10, "0.0") + " ms"
                 L43.Text = "   Trimmer : " & Format(IntegratoreGas2 / 10, "0.0") + " ms"
                 L44.Text = "   Press.Rid : " & Format(PressioneMediaRiduttore / 100, "0.00") + " bar"
 
@@ -420,7 +420,7 @@ Partial Public Class I6PCS_Acquisizione
                 Catch : End Try
 
                 L41.Text = "   Ref.    : " & Format(TInjMinimo / 10, "0.0") + " ms"
-                L42.Text = "   T.inj : " & Format(TInjMinimo / 10, "0.0") + " ms"
+                L42.Text = "   T.inj : " & Format(TInjMinimoGas / 10, "0.0") + " ms"
                 L43.Text = "   Trimmer : " & Format(IntegratoreGas2 / 10, "0.0") + " ms"
                 L44.Text = "   Press.Rid : " & Format(PressioneMediaRiduttore / 100, "0.00") + " bar"
 

@@ -18,8 +18,8 @@ Partial Public Class I6PCS_Acquisizione
 
         Lsnow.Text = Languages.GetWord("CalibGasTune") + " - " + _
           Languages.GetWord("CalibOutMin")
-        messaggio.Text = Languages.GetWord("CalibBringEngine") + _
-          rrotnomreg + " " + Languages.GetWord("revolutions") + " (" + rpm + ")"
+        messaggio.Text = Languages.GetWord("CalibBringEngine") & _
+          rrotnomreg & " " & Languages.GetWord("revolutions") & " (" & rpm & ")"
 
         resettacelle()
 

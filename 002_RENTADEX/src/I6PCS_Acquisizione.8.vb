@@ -12,7 +12,7 @@ Partial Public Class I6PCS_Acquisizione
         Button3.Visible = False
         Timer1.Enabled = False
         ContatoreScansioni = 0
-        steps = 14
+        steps = 12
         IntegratoreGas2 = 0
         ls8.ForeColor = Color.Green
         fp5.BackgroundImage = My.Resources.OK1

@@ -177,8 +177,9 @@ Public Class InjEmultorPanel
     End Sub
 
     Private Sub InjEmultorPanel_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing this panel ends the whole application.
-        Application.Exit()
+        ' Closing this panel ends the whole application. Application.Exit closes this window again
+        ' (reason ApplicationExitCall); under Mono it has no guard against being re-entered from here.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
     Private Sub TrackBar4_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar4.Scroll
@@ -265,15 +266,16 @@ Public Class InjEmultorPanel
             ' scansioni" line before it supplies the record count.
             Do
                 Line = sr.ReadLine()
+                ' The count line has no trailing separator, so it is split before the cut below.
+                If Line.Contains("Numero scansioni") Then
+                    DATATMP1 = Line.Split(";")
+                    DataloggerOutput.num_acq_da_csv = Trim(DATATMP1(1))
+                End If
                 ' Each line loses its last character, the trailing separator. An empty line or end
                 ' of file throws here and shows the error box.
                 Line = Line.Remove(Line.Length - 1, 1)
                 DATATMP = Line.Split(";")
 
-                If Line.Contains("Numero scansioni") Then
-                    DATATMP1 = Line.Split(";")
-                    DataloggerOutput.num_acq_da_csv = Trim(DATATMP1(1))
-                End If
                 If Line.Contains("RPM") Then
                     trovvalue1 = True
                     Exit Do
@@ -285,8 +287,8 @@ Public Class InjEmultorPanel
             If trovvalue1 = True Then 'numero totale segnali da CSV
                 DATATMP = Line.Split(";")
                 DataloggerOutput.lista_segnali_da_csv.Clear()
-                ' Column 0 and the last field are skipped as signal names.
-                For IND = 1 To DATATMP.Length - 2
+                ' Column 0 (the time) is skipped as a signal name.
+                For IND = 1 To DATATMP.Length - 1
 
                     DataloggerOutput.lista_segnali_da_csv.Add(DATATMP(IND))
                     If DATATMP(IND).ToString.ToUpper = "RPM" Then

@@ -308,7 +308,7 @@ Partial Public Class IntX
                 If DLC > 0 Then
 
                     AzzeraListaSegnali()
-                    set_data(obd.CAN_TXDLC, 8, True, 1, 0, 1)
+                    set_data(obd.CAN_TXDLC, DLC, True, 1, 0, 1)
                     TrasmettiScrittureSegnaliQuick()
 
                 End If
@@ -346,8 +346,18 @@ Partial Public Class IntX
         get_data(obd.CAN_LOAD, f, 1, 0, 1)
         get_data(obd.CAN_CONF, f, 1, 0, 1)
         get_data(obd.CAN_TRIMMER_VEL1, f, 1, 0, 1)
+        get_data(obd.CAN_TRIMMER_LEN1, f, 1, 0, 1)
         get_data(obd.CAN_SYSTEM, f, 1, 0, 1)
         get_data(obd.CAN_SPEED, f, 1, 0, 1)
+        get_data(obd.CAN_RXDLC, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE0, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE1, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE2, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE3, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE4, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE5, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE6, f, 1, 0, 1)
+        get_data(obd.CAN_RXBYTE7, f, 1, 0, 1)
 
 
         '}}}

@@ -45,7 +45,7 @@ Partial Public Class IntX
     End Function
 
     ''' <summary>
-    ''' As myasc, but a space (how XLC.WriteParamInString writes an Int32 0) or nothing reads as 0.
+    ''' As myasc, but a space (how older .xlc files hold an Int32 0) or nothing reads as 0.
     ''' </summary>
     Public Function myascs0(ByVal carattere As String) As Integer
         If carattere Is Nothing OrElse carattere.Length = 0 OrElse carattere.Substring(0, 1) = " " Then Return 0

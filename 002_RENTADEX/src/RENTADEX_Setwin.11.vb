@@ -33,7 +33,7 @@ Partial Public Class RentaDex_Setwin
                         ' RPMInt table; any other table gets the number 255.
                         If ParInputFrm.TextBox1.Text = "P" Or ParInputFrm.TextBox1.Text = "p" Then
                             temp = 255
-                        Else : temp = ParInputFrm.RetVal()
+                        Else : temp = ParInputFrm.RetVal
                         End If
                         For i = 0 To TabGrid.SelectedCells.Count - 1
                             ' An exception from one cell is ignored so the remaining selected

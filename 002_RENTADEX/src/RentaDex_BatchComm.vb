@@ -36,7 +36,7 @@ Public Class RentaDex_BatchComm
     ''' </summary>
     Public Sub Runprocess(ByVal process As String, ByVal param As String)
         RentaDex_Browser.Enabled = False
-        RefreshTimer.Enabled = False
+        IntX.RefreshTimer.Enabled = False
         IntX.modalita = "-"
         Select Case process
             Case "38REST" 'SAPB Read Register
@@ -167,7 +167,7 @@ Public Class RentaDex_BatchComm
                 CommandUnknow()
 
         End Select
-        RefreshTimer.Enabled = True
+        IntX.RefreshTimer.Enabled = True
         RentaDex_Browser.Enabled = True
     End Sub
 
@@ -211,14 +211,14 @@ Public Class RentaDex_BatchComm
         ' A script file yields the process in element 0 and the parameters in element 1.
         Dim scr(2) As String
         scr = Crypto.ApriScriptFile(OpenFile.FileName)
-        ' Disposing the dialog raises OpenFile_Disposed, which closes this form. The loaded
-        ' command still runs afterwards.
-        OpenFile.Dispose()
         process.Text = scr(0)
         parameters.Text = scr(1)
         IntX.attendi(100)
         sendcomm()
         IntX.attendi(100)
+        ' Disposing the dialog raises OpenFile_Disposed, which closes this form. It comes after
+        ' the command: the boxes of a closed form no longer hold their text under Mono.
+        OpenFile.Dispose()
         Me.Close()
     End Sub
 

@@ -77,7 +77,8 @@ ERRORE:
                     Case "FileExplorer"
                         NewImpianto.BackColor = Color.LimeGreen
                 End Select
-                Dim di As New System.IO.DirectoryInfo(BASEDIR & "\" & oParent.FullPath & "\")
+                oParent.Nodes.Add(NewImpianto)
+                Dim di As System.IO.DirectoryInfo = d
                 ' The empty child is the placeholder that BeforeExpand looks for to load a node's
                 ' contents lazily on first expansion.
                 NewImpianto.Nodes.Add("")

@@ -121,6 +121,10 @@ Partial Public Class RentaDex_Browser
           If IntX.rs232_connection Then
 
             IntX.SOURCE = "ECU"
+            ' The main window's mode, which its Activated handler also sets; a window manager
+            ' activates this window again once IntX hides, Mono with none does not. The bootloader
+            ' probe builds RentaDex_Setwin, whose checked real-time box leaves "RealTimeX".
+            IntX.modalita = "Idle"
             Me.Enabled = False
             ' The port is saved to the INI as soon as the link is up, before any ECU read, so the
             ' next start reuses it even if the reads fail.
@@ -211,6 +215,7 @@ Partial Public Class RentaDex_Browser
         RefreshForm(RentaDex_Chart,ToolTip1)
         RefreshForm(RentaDex_RTMonitor,ToolTip1)
         RefreshForm(RentaDex_Setwin,ToolTip1)
+        RefreshForm(settaggio,ToolTip1)
         RefreshForm(RentaDex_Wizard,ToolTip1)
         RefreshForm(RentaDex_InjCurveEditor,ToolTip1)
         menubrowserbuild()

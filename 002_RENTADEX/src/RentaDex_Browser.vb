@@ -98,8 +98,9 @@ Partial Public Class RentaDex_Browser
     ''' Declared Ansi, so every string argument is converted to the system ANSI code page, and
     ''' characters outside it cannot reach the shell intact. A return value above 32 signals success
     ''' and smaller values are error codes. nShowCmd takes a Windows show-window value.
+    ''' The strings go in only (LPStr), so vbNullString reaches the shell as a null pointer.
     ''' </summary>
-    Public Declare Ansi Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+    Public Declare Ansi Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpOperation As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpFile As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpParameters As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 
     ''' <summary>
     ''' This attribute makes the debugger step over the constructor as code not written by the user.

@@ -222,14 +222,13 @@ Partial Public Class RentaDex_CANInt
     End Function
 
     ''' <summary>
-    ''' Divides each byte by 32 and lets Hex round the quotient to a whole number, then joins the
-    ''' results as Id_Msk_H * 256 + Id_Msk_L. Example: Id_Msk_L = 224 and Id_Msk_H = 64 give 2 * 256
-    ''' + 7 = 519.
+    ''' The inverse of Id_Msk_Builder: the ID is Id_Msk_H * 8 + Id_Msk_L \ 32, joined from its upper
+    ''' and lower byte. Example: Id_Msk_L = 0 and Id_Msk_H = 253 give 7 * 256 + 232 = 2024 (0x7E8).
     ''' </summary>
     Private Function Id_Msk_Reader(ByVal Id_Msk_L As Integer, ByVal Id_Msk_H As Integer) As Integer
         Dim RXMsk_high_byte, RXMsk_low_byte As String
-        RXMsk_high_byte = Hex(Id_Msk_H / 32)
-        RXMsk_low_byte = Hex(Id_Msk_L / 32)
+        RXMsk_high_byte = Hex(Id_Msk_H \ 32)
+        RXMsk_low_byte = Hex((Id_Msk_H Mod 32) * 8 + Id_Msk_L \ 32)
         Return CLng("&H" & RXMsk_high_byte) * 256 + CLng("&H" & RXMsk_low_byte)
     End Function
 

@@ -167,7 +167,7 @@ Partial Public Class RentaDex_CANInt
 
             lbl.ForeColor = Drawing.Color.Lime
             ' This branch has no sign slot, so padding starts at index 0.
-            For ind As Byte = 0 To len_part_int - Len(Fix(number).ToString) - 1
+            For ind As Integer = 0 To len_part_int - Len(Fix(number).ToString) - 1
                 lbl.Select(ind, 1)
                 lbl.SelectedText = " "
             Next

@@ -338,6 +338,7 @@ Partial Public Class RentaDex_Chart
     Private Sub Chart1_DataChangedByUser(ByVal sender As Object, ByVal e As SysaVo.ChartFX.PointLabelEventArgs) _
     Handles Chart1.DataChangedByUser
         Call aggiorna_mappabase_da_grafico()
+        Call aggiorna_griglia_da_mappabase()
     End Sub
 
     Private Sub RadioButton1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -454,10 +455,10 @@ Partial Public Class RentaDex_Chart
                     ' The string is multiplied before Val, so non-numeric text throws and ends in
                     ' the error message. Indexes 251-253 hold the three setup values as tenths,
                     ' and 253 is passed as the last index written.
-                    array_mappa_base_gas(251) = Val(TextBox5.Text * 10)
-                    array_mappa_base_gas(252) = Val(TextBox7.Text * 10)
-                    array_mappa_base_gas(253) = Val(TextBox11.Text * 10)
-                    Call SalvaFile(SaveFile.FileName, array_mappa_base_gas, 253, 0, 0)
+                    IntX.array_mappa_base_gas(251) = Val(TextBox5.Text * 10)
+                    IntX.array_mappa_base_gas(252) = Val(TextBox7.Text * 10)
+                    IntX.array_mappa_base_gas(253) = Val(TextBox11.Text * 10)
+                    Call SalvaFile(SaveFile.FileName, IntX.array_mappa_base_gas, 253, 0, 0)
 
                 Catch
                     MsgBox("Error during save file process. Please check parameters.", MsgBoxStyle.Critical)
@@ -494,9 +495,9 @@ Partial Public Class RentaDex_Chart
                     For y = 0 To 9
                         Try
                             y1 = x * 10 + y
-                            ' Stored bytes carry a 129 offset in tenths: 149 gives +2.0 and 119
+                            ' Stored bytes carry a 127 offset in tenths: 147 gives +2.0 and 107
                             ' gives -2.0.
-                            tmp = (IntX.array_mappa_base_gas(y1) - 129) / 10
+                            tmp = (IntX.array_mappa_base_gas(y1) - 127) / 10
                             tmp1 = tmp
 
                             If tmp1 < 0 Then
@@ -519,9 +520,9 @@ Partial Public Class RentaDex_Chart
                 For x = 0 To 24
                     For y = 0 To 9
                         y1 = x * 10 + y
-                        tmp = (IntX.array_mappa_base_gas(y1) - 129) / 10
+                        tmp = (IntX.array_mappa_base_gas(y1) - 127) / 10
                         ' Absolute value = petrol ms of the cell + relative offset. Row 3, column
-                        ' 5 (index 35) with byte 149 gives 3.5 + 2.0 = 5.5.
+                        ' 5 (index 35) with byte 147 gives 3.5 + 2.0 = 5.5.
                         tmp1 = y1 / 10 + tmp
 
                         ' A negative absolute result is shown as 0.0.

@@ -31,9 +31,9 @@ Partial Public Class RentaDex_Chart
                     Try
                         valore_griglia = Mappa.Rows(Rt).Cells(Rg).Value * 10
 
-                        ' The stored byte is 129 plus the grid value in tenths, capped at 255. For
-                        ' example, 1.5 becomes 144.
-                        valore_da_inserire = valore_griglia + 129
+                        ' The stored byte is 127 plus the grid value in tenths, capped at 255. For
+                        ' example, 1.5 becomes 142.
+                        valore_da_inserire = valore_griglia + 127
                         If valore_da_inserire > 255 Then valore_da_inserire = 255
                     Catch
                         valore_griglia = 129
@@ -57,9 +57,9 @@ Partial Public Class RentaDex_Chart
                     cont = Rt * 10 + Rg
                     Try
                         ' In this mode the grid holds the absolute value, and the byte stores its
-                        ' offset from the cell index in tenths. Index 35 holding 4.0 gives 129 +
-                        ' 40 - 35 = 134.
-                        valore_da_inserire = (129 + Mappa.Rows(Rt).Cells(Rg).Value * 10) - (Rt * 10 + Rg)
+                        ' offset from the cell index in tenths. Index 35 holding 4.0 gives 127 +
+                        ' 40 - 35 = 132.
+                        valore_da_inserire = (127 + Mappa.Rows(Rt).Cells(Rg).Value * 10) - (Rt * 10 + Rg)
                         IntX.array_mappa_base_gas(Rt * 10 + Rg) = CByte(valore_da_inserire)
                         If valore_da_inserire < 0 Then IntX.array_mappa_base_gas(Rt * 10 + Rg) = 2
                         If valore_da_inserire > 255 Then IntX.array_mappa_base_gas(Rt * 10 + Rg) = 255
@@ -188,8 +188,8 @@ Partial Public Class RentaDex_Chart
         Dim n As Integer
         Dim incr_x1 As Integer
         ' Arrays are reference types, so writes through base_gas land in
-        ' Variabili_applicazione.array_mappa_base_gas.
-        Dim base_gas As Object = Variabili_applicazione.array_mappa_base_gas
+        ' IntX.array_mappa_base_gas.
+        Dim base_gas As Object = IntX.array_mappa_base_gas
         Dim riga As Single
         Dim differe As Single
         Dim valore_grafico_1 As Integer
@@ -250,7 +250,7 @@ Partial Public Class RentaDex_Chart
         Next
     End Sub
     Private Sub makeline_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles makeline_button.Click
-        mkline(pet_start.Text, pet_stop.Text, gas_start.Text, gas_stop.Text)
+        mkline(pet_start.Text * 10, pet_stop.Text * 10, gas_start.Text * 10, gas_stop.Text * 10)
         ' The stop point becomes the next start, so successive clicks draw a chained line.
         pet_start.Text = pet_stop.Text
         gas_start.Text = gas_stop.Text

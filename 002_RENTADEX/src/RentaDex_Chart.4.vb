@@ -276,7 +276,7 @@ Partial Public Class RentaDex_Chart
 
                             If Mappa.SelectedCells.Count > 0 Then
 
-                                ARG1 = Mid(ARG1, 1, Len(ARG1) - 1)
+                                ARG1 = Val(ARG1)
                                 For cnt = 0 To Mappa.SelectedCells.Count - 1
                                     vrowsel = (Mappa.SelectedCells.Item(cnt).RowIndex * 10) + Mappa.SelectedCells.Item(cnt).ColumnIndex
                                     valset = ((vrowsel / 100) * ARG1) / 10

@@ -331,11 +331,12 @@ Partial Public Class RentaDex_Chart
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim i As Integer
-        ' Fills all 256 cells as 128 + i/100 × the factor. Example: factor 10 at i = 50 gives 133.
+        ' Fills all 256 cells as 127 + i/100 × the factor. Example: factor 10 at i = 50 gives 132.
         For i = 0 To 255
-            Variabili_applicazione.array_mappa_base_gas(i) = 128 + (CDbl(i / 100) * CDbl(TextBox6.Text))
+            IntX.array_mappa_base_gas(i) = 127 + (CDbl(i / 100) * CDbl(TextBox6.Text))
         Next
         aggiorna_grafico_da_mappabase()
+        aggiorna_griglia_da_mappabase()
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click

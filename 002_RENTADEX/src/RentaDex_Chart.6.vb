@@ -137,7 +137,7 @@ Partial Public Class RentaDex_Chart
                 ' half-loaded values.
                 aggmaplock = True
                 If Me.TextBox6.Text = "M3IMP" Then
-                    Variabili_applicazione.ApriFileM3(OpenFile.FileName, Variabili_applicazione.array_mappa_base_gas, 253, 0)
+                    Variabili_applicazione.ApriFileM3(OpenFile.FileName, IntX.array_mappa_base_gas, 253, 0)
                 Else
 
                     ' Files that are not M3IMP reset the edit points to defaults and take point 9
@@ -215,15 +215,15 @@ Partial Public Class RentaDex_Chart
                     pet_stop.Text = bx.From / 10
                     gas_start.Text = bz.To
                     gas_stop.Text = bz.From
-                    Chart1.Point(0, CInt(bz.From)).MarkerShape = SysaVo.ChartFX.MarkerShape.InvertedTriangle
-                    Chart1.Point(0, CInt(bz.To)).MarkerShape = SysaVo.ChartFX.MarkerShape.InvertedTriangle
+                    Chart1.Point(0, CInt(bx.From)).MarkerShape = SysaVo.ChartFX.MarkerShape.InvertedTriangle
+                    Chart1.Point(0, CInt(bx.To)).MarkerShape = SysaVo.ChartFX.MarkerShape.InvertedTriangle
                     inibsetstripe = False
                 Else
                     inibsetstripe = True
                     pet_stop.Text = bx.To / 10
                     pet_start.Text = bx.From / 10
-                    gas_start.Text = bz.To
-                    gas_stop.Text = bz.From
+                    gas_start.Text = bz.From
+                    gas_stop.Text = bz.To
                     Chart1.MarkerToPixel(0, CInt(bz.To))
                     Chart1.MarkerToPixel(0, CInt(bz.From))
                     inibsetstripe = False
@@ -250,9 +250,9 @@ Partial Public Class RentaDex_Chart
         ' selezione strisce x e z da mappa benzina per aggiunta punto fuori briglia (aggiunta linea)
         Dim zl As Integer ' z di partenza
         Dim zf As Integer ' z di arrivo
-        ' Both ends are offsets from 128, the start at cell TextBox4*10 and the end at cell 249.
-        zl = IntX.array_mappa_base_gas((Val(TextBox4.Text)) * 10) - 128 ' z di partenza
-        zf = IntX.array_mappa_base_gas(249) - 128 ' z di arrivo
+        ' Both ends are offsets from 127, the start at cell TextBox4*10 and the end at cell 249.
+        zl = IntX.array_mappa_base_gas((Val(TextBox4.Text)) * 10) - 127 ' z di partenza
+        zf = IntX.array_mappa_base_gas(249) - 127 ' z di arrivo
         ' This matches Button7 except that the end is raised by 2 instead of lowered by 2.
         mkline(Val(TextBox4.Text) * 10, 249, Val(TextBox4.Text) * 10 + zl, zf + 249 + 2)
         Call aggiorna_griglia_da_mappabase()
@@ -263,8 +263,8 @@ Partial Public Class RentaDex_Chart
         ' selezione strisce x e z da mappa benzina per aggiunta punto fuori briglia (aggiunta linea)
         Dim zl As Integer
         Dim zf As Integer
-        zl = IntX.array_mappa_base_gas((Val(TextBox4.Text)) * 10) - 128
-        zf = IntX.array_mappa_base_gas(249) - 128
+        zl = IntX.array_mappa_base_gas((Val(TextBox4.Text)) * 10) - 127
+        zf = IntX.array_mappa_base_gas(249) - 127
         mkline(Val(TextBox4.Text) * 10, 249, Val(TextBox4.Text) * 10 + zl, zf + 249 - 2)
         Call aggiorna_griglia_da_mappabase()
         Call aggiorna_grafico_da_mappabase()

@@ -762,6 +762,7 @@ Partial Class RentaDex_Chart
         Me.TextBox8.ReadOnly = False
         Me.TextBox8.Size = New System.Drawing.Size(58, 20)
         Me.TextBox8.TabIndex = 7
+        Me.TextBox8.Text = "0"
         Me.TextBox8.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Label14
@@ -782,6 +783,7 @@ Partial Class RentaDex_Chart
         Me.TextBox9.ReadOnly = True
         Me.TextBox9.Size = New System.Drawing.Size(58, 20)
         Me.TextBox9.TabIndex = 9
+        Me.TextBox9.Text = "0"
         Me.TextBox9.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Label19

@@ -558,7 +558,7 @@ Partial Public Class RentaDex_InjCurveEditor
 
     ''' <summary>
     ''' Linearly maps petrol times bst..bsp onto gas times gst..gsp, both ends included. Each entry
-    ''' stores 129 plus the gas-minus-petrol gap.
+    ''' stores 127 plus the gas-minus-petrol gap.
     ''' </summary>
     Sub mkline(ByVal bst As Integer, ByVal bsp As Integer, ByVal gst As Integer, ByVal gsp As Integer)
         ' If any endpoint is 0, the segment is skipped and its map entries keep their old values.
@@ -574,9 +574,9 @@ Partial Public Class RentaDex_InjCurveEditor
                         Dim gta As Object
                         gta = gst + (n * pas)
                         ' With bst = 20, bsp = 40, gst = 22 and gsp = 46, the step is 1.2. At n =
-                        ' 10 the gas value is 34 at index 30, so the stored value is 129 + 4 =
-                        ' 133. An index outside the array throws and ends the segment early.
-                        IntX.array_mappa_base_gas(bst + n) = 129 + (gta - (bst + n))
+                        ' 10 the gas value is 34 at index 30, so the stored value is 127 + 4 =
+                        ' 131. An index outside the array throws and ends the segment early.
+                        IntX.array_mappa_base_gas(bst + n) = 127 + (gta - (bst + n))
 
                     Next
                 End If

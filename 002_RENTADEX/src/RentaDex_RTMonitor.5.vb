@@ -28,10 +28,9 @@ Partial Public Class RentaDex_RTMonitor
                 If RadioButton2.Checked = False Then
                     'in forma non continua
                     monitor_segnali.NValues = 1
-                    ' spendisegnali is still 0 here, so this runs once. Only series 0 is written,
-                    ' into slot 0.
-                    For tmp1 = 0 To spendisegnali
-                        monitor_segnali.Value(0, 0) = get_sign_chart(0)
+                    ' Every series gets its current value in slot 0.
+                    For tmp1 = 0 To monitor_segnali.NSeries - 1
+                        monitor_segnali.Value(tmp1, 0) = get_sign_chart(tmp1)
                     Next
 
                 Else

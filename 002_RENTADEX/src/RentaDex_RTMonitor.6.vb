@@ -41,10 +41,10 @@ Partial Public Class RentaDex_RTMonitor
 
             Label7.Text = IntX.iniettore_gas.IntegratoreGAS.valore - 128 & "%"
             Try
-                ' Offset by 129 and shown in tenths: raw 159 gives "3.0". Format uses the current
+                ' Offset by 128 and shown in tenths: raw 158 gives "3.0". Format uses the current
                 ' culture's decimal separator. If anything here throws, the label keeps its
                 ' previous text.
-                Label8.Text = Format((IntX.iniettore_gas.IntegratoreMappa.valore - 129) / 10, "0.0")
+                Label8.Text = Format((IntX.iniettore_gas.IntegratoreMappa.valore - 128) / 10, "0.0")
             Catch
             Finally
             End Try
@@ -72,7 +72,6 @@ Partial Public Class RentaDex_RTMonitor
                     Chart2.Value(2, 0) = IntX.iniettore_gas.IntegratoreMAP.valore - 128
                     Chart2.Value(4, 0) = IntX.iniettore_gas.IntegratoreRPM.valore - 128
                 End If
-                ' Series 0 uses an offset of 128, while Label8 uses 129 for the same integrator.
                 Chart2.Value(0, 0) = IntX.iniettore_gas.IntegratoreMappa.valore - 128
                 Chart2.Value(1, 0) = IntX.iniettore_gas.IntegratorePressioneGas.valore - 128
                 Chart2.Value(3, 0) = IntX.iniettore_gas.IntegratoreTemperaturaGas.valore - 128
@@ -309,7 +308,7 @@ Partial Public Class RentaDex_RTMonitor
             Case (11 - extra_index)
                 get_sign_value = (IntX.iniettore_gas.IntegratoreGAS.valore - 128)
             Case (12 - extra_index)
-                get_sign_value = IntX.iniettore_gas.ScompensoPressioneRiduttore.valore - 128 * IntX.iniettore_gas.ScompensoPressioneRiduttore.coeff
+                get_sign_value = (IntX.iniettore_gas.ScompensoPressioneRiduttore.valore - 128) * IntX.iniettore_gas.ScompensoPressioneRiduttore.coeff
             Case (13 - extra_index)
                 get_sign_value = IntX.ECU.tens_batteria.valore
             Case (14 - extra_index)

@@ -290,12 +290,12 @@ Partial Public Class RentaDex_RTMonitor
                 F_name = System.IO.Path.GetFileNameWithoutExtension(SaveFile.FileName)
                 ' RECPOINT is reset to 0 when recording starts, so it counts the records taken
                 ' since then.
-                Export_as_html(Path_F & "\" & F_name & ".htm", DatalogData, 10, as_list, RECPOINT)
+                Export_as_html(Path_F & "\" & F_name & ".htm", DatalogData, 1000 / Timer1.Interval, as_list, RECPOINT)
             Case 1
                 Path_F = System.IO.Path.GetDirectoryName(SaveFile.FileName)
                 If Not Me.SaveFile.FileName.Contains(".csv") Then SaveFile.FileName = SaveFile.FileName & ".csv"
                 F_name = System.IO.Path.GetFileNameWithoutExtension(SaveFile.FileName)
-                Export_as_csv(Path_F & "\" & F_name & ".csv", DatalogData, 10, as_list, RECPOINT)
+                Export_as_csv(Path_F & "\" & F_name & ".csv", DatalogData, 1000 / Timer1.Interval, as_list, RECPOINT)
         End Select
 
     End Sub

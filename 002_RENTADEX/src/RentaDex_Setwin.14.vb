@@ -149,12 +149,11 @@ Partial Public Class RentaDex_Setwin
         If IntX.commutatore.TestPressCommutazDec Then
             pcommdo_f.Checked = True
             pcommdo.Text = IntX.commutatore.pcommdo.valore / 100
-            ' labelmapgas is written by both blocks, so the decel block's text always replaces the
-            ' accel one.
+            ' labelmapgas shows whichever of the accel and decel tests is set; with neither, "<>".
             labelmapgas.Text = "Map <" & IntX.commutatore.pcommdo.valore / 100 & IntX.commutatore.pcommup.unita
         Else
             pcommdo_f.Checked = False
-            labelmapgas.Text = "Map <>" & IntX.commutatore.pcommup.unita
+            If Not IntX.commutatore.TestPressCommutazAcc Then labelmapgas.Text = "Map <>" & IntX.commutatore.pcommup.unita
         End If
         If IntX.commutatore.TestPressAutoCommutaz Then
             param = IntX.commutatore.lowpcomm.valore

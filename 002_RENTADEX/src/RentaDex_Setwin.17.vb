@@ -118,8 +118,8 @@ Partial Public Class RentaDex_Setwin
                 ' Other types keep only one byte. With divisor 1, that tops out at 255, shown as
                 ' 2.55.
                 pgasmax.Text = Format(IntX.riduttore.PGas_massimo.valore / (100 / IntX.pressione.DivisorePgas.valore), "0.00")
-                ' The text is capped at 2,55, written with a comma as the decimal separator.
-                If pgasmax.Text > "2,55" Then
+                ' The value is capped at 2,55 (comma decimals).
+                If CDbl(pgasmax.Text) > 2.55 Then
                     pgasmax.Text = "2,55"
 
                 End If

@@ -29,6 +29,8 @@ Partial Public Class RentaDex_Setwin
                 titolo = "Parametri ECU"
                 PictureBox1.Image = My.Resources.grafica_menu.ecu
                 Box_ecuparam.Visible = True
+                ' The resets of the test and fitting data are for production (FULL mode) only.
+                GroupBox3.Visible = ModType = "FULL"
                 mostra(eplab1, eplab2, eplab3, eplab4, eplab5, eplab6, eplab7, eplab8)
             Case "datinstall"
                 titolo = "Dati installazione"

@@ -209,7 +209,7 @@ Partial Public Class RentaDex_Setwin
             If auto_programming = True Then
                 MessageBox.Show(Languages.GetWord("fwerr"), "Firmware Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 IntX.ComPort = LastPort
-                IntX.Rs232_init()
+                IntX.rs232_init_check()
                 IntX.COMFAILCOUNTER = 0
                 IntX.rs232_connection = True
 

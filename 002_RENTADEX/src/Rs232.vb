@@ -104,7 +104,8 @@ Namespace Rs232
         ''' <summary>
         ''' Reads nbyte bytes into InputStreamString. It waits for the first byte as long as the
         ''' whole reply takes on the line plus Timeout, then Timeout between bytes; what arrived by
-        ''' then is kept. Read(0) empties the input buffer. Returns the number of bytes read.
+        ''' then is kept, as when the line hangs up (a read that gives no byte). Read(0) empties the
+        ''' input buffer. Returns the number of bytes read.
         ''' </summary>
         Public Function Read(ByVal nbyte As Integer) As Integer
             ultimaLettura = ""
@@ -119,7 +120,9 @@ Namespace Rs232
             Do While letti < nbyte
                 Try
                     porta.ReadTimeout = Math.Max(1, attesa)
-                    letti += porta.Read(buf, letti, nbyte - letti)
+                    Dim arrivati As Integer = porta.Read(buf, letti, nbyte - letti)
+                    If arrivati <= 0 Then Exit Do
+                    letti += arrivati
                 Catch ex As TimeoutException
                     Exit Do
                 End Try

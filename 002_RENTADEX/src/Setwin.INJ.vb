@@ -312,12 +312,13 @@ Partial Class RentaDex_Setwin
 
     Public Sub AggiornaRpullup()
         Dim a As String
-        If IntX.commutatore.SLPu100 Then
+        If Centpu.Checked Then
             a = " 100 ohm"
         Else
             a = " 4700 ohm"
         End If
-        ' aprisl calls this after loading a file, so the speed shown here matches velox_sign.
+        ' aprisl calls this after loading a file, so the pull-up and speed shown here match the
+        ' fields (get_levels has set them from the unit).
         Labelslv.Text = Languages.GetWord("Pull-Up") & ":" & a & vbNewLine & Languages.GetWord("speed") & ": " & velox_sign.Value
     End Sub
 

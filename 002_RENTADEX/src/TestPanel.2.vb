@@ -231,7 +231,7 @@ Partial Public Class TestPanel
                 Label8.Text = "Preparazione"
                 Me.Refresh()
             Case 20
-                IntX.SwitchPet()
+                IntX.SwitchGas()
                 Label8.Text = "Commutazione a gas" & vbCrLf & "(Test iniettori..)"
             Case 25 'aggiuntivo
                 Label8.Text = "Test parametri.."

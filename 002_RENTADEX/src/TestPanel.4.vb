@@ -442,8 +442,8 @@ Partial Public Class TestPanel
             DataGridView1.Rows.Clear()
             ' With no test file, the rows fall back to 0.1 and 5, the counter to 0000 and
             ' auto-increment on.
-            PADD("Tensione Sensore di pressione gas         ", "0.1", "5")
-            PADD("Tensione Sensore MAP                      ", "0.1", "5")
+            PADD("Tensione Sensore di pressione gas         ", "5", "0.1")
+            PADD("Tensione Sensore MAP                      ", "5", "0.1")
             TextBox7.Text = "SP " + Me.getmonthchar(Now.Month) + " " + Format(Now, "yy") + "-"
             RadioButton1.Checked = True
             TextBox8.Text = Format(CInt(0), "0000")

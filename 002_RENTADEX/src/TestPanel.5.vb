@@ -12,7 +12,8 @@ Imports ChartFX.WinForms
 Imports System.Drawing.Drawing2D
 Imports System.Convert
 Imports Microsoft.VisualBasic
-Imports System.String
+' Imports System.String: its String.Format hid VB's Format in this file, so dates, times and
+' counters came out unformatted (a log name with / and :).
 Imports Variabili_applicazione.VarApp
 Partial Public Class TestPanel
     Inherits System.Windows.Forms.Form

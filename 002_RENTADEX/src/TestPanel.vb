@@ -77,6 +77,7 @@ Partial Public Class TestPanel
         If load = False Then
             Dim RMAX As Integer = 14
             If RadioButton2.Checked = True Then RMAX = 16
+            If RadioButton3.Checked = True Then RMAX = 18
             Try
                 ' An edit to a min or max cell in a per-cylinder row is copied to every
                 ' per-cylinder row in that column. The source is the selected cell, not the event
@@ -87,8 +88,9 @@ Partial Public Class TestPanel
                         COL = DataGridView1.SelectedCells(0).ColumnIndex
                         Dim NCAM As Integer = 3
                         If RadioButton2.Checked = True Then NCAM = 5
-                        ' The loop covers 4 rows (11-14), or 6 rows (11-16) when RadioButton2 is
-                        ' checked.
+                        If RadioButton3.Checked = True Then NCAM = 7
+                        ' The loop covers 4 rows (11-14), 6 rows (11-16) when RadioButton2 is
+                        ' checked, or 8 rows (11-18) when RadioButton3 is.
                         For In_ = 0 To NCAM
                             DataGridView1.Rows(11 + In_).Cells(COL).Value = DataGridView1.Rows(DataGridView1.SelectedCells(0).RowIndex).Cells(DataGridView1.SelectedCells(0).ColumnIndex).Value
                         Next

@@ -322,8 +322,8 @@ Friend Module DataloggerOutput
 End Module
 Public Module DECPRINT
     ''' <summary>
-    ''' These offsets persist across pages and calls. Each call draws from offset + 1, and LenSetup
-    ''' advances by the characters that fit.
+    ''' Each call draws from offset + 1; LenSetup advances by the characters that fit and both are
+    ''' set back to 0 once the page is drawn.
     ''' </summary>
     Private LenLink As Integer
     Private LenSetup As Integer
@@ -445,6 +445,7 @@ Public Module DECPRINT
 
 
         LenLink = 0
+        LenSetup = 0
 
         FontData = New Font("Verdana", 9, FontStyle.Regular)
 

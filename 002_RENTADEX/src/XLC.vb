@@ -317,15 +317,15 @@ Module XLC
             Next
             s = ReadParam(Filestring, "rpmmep")
             For i = 0 To 15
-                IntX.MapEditPointsRPM(i + 0) = IntX.myasc(Mid(s, i + 2, 1))
+                IntX.MapEditPointsRPM(i + 0) = IntX.myasc(Mid(s, i + 1, 1))
             Next
             s = ReadParam(Filestring, "mmep")
             For i = 0 To 15
-                IntX.MapEditPointsMAP(i + 0) = IntX.myasc(Mid(s, i + 2, 1))
+                IntX.MapEditPointsMAP(i + 0) = IntX.myasc(Mid(s, i + 1, 1))
             Next
-            s = ReadParam(Filestring, "dfmep")
+            s = ReadParam(Filestring, "dfep")
             For i = 0 To 15
-                IntX.MapEditPointsDRIFT(i + 0) = IntX.myasc(Mid(s, i + 2, 1))
+                IntX.MapEditPointsDRIFT(i + 0) = IntX.myasc(Mid(s, i + 1, 1))
             Next
         Catch
         End Try
@@ -501,8 +501,8 @@ Module XLC
         End Try
 
         Try
-            ' A space (32) means 0, because WriteParamInString writes Int32 zero as a space. Any
-            ' exception here marks the type as 255.
+            ' A space (32) means 0, because WriteParamInString once wrote Int32 zero as a space.
+            ' Any exception here marks the type as 255.
             s = ReadParam(Filestring, "ecutype")
             If IntX.myasc(Mid(s, 1, 1)) = 32 Then
                 IntX.ECU.ECU_type.valore = 0
@@ -754,7 +754,7 @@ Module XLC
         'Mappa base	[basemap]
         Filestring = ""
         ' Chr(Val(...)) yields a Char, which WriteParamInString appends unchanged. Zero therefore
-        ' goes into the file as Chr(0), not as the space that a bare Int32 zero would produce.
+        ' goes into the file as Chr(0).
         For i = 0 To 270
             Filestring = WriteParamInString(Filestring, Chr(Val(IntX.array_mappa_base_gas(i + 0))))
         Next i
@@ -973,7 +973,7 @@ Module XLC
     End Function
     ''' <summary>
     ''' Value types are decided at run time because the parameters are untyped. Boolean becomes
-    ''' Chr(255) or Chr(1), Char is appended as is, and Int32 zero becomes a space. Any other value
+    ''' Chr(255) or Chr(1), Char is appended as is, and Int32 zero becomes Chr(0). Any other value
     ''' goes through Chr. If Chr fails for an Int32, nothing is appended and every later byte in the
     ''' section moves one position left.
     ''' </summary>
@@ -991,7 +991,7 @@ Module XLC
                 stringa &= value
             Case "Int32"
                 If value = 0 Then
-                    stringa &= " "
+                    stringa &= Chr(0)
                 Else
                     Try
                         stringa &= Chr(value)
@@ -1005,8 +1005,7 @@ Module XLC
         Return stringa
     End Function
     ''' <summary>
-    ''' Same as WriteParamInString, except that Int32 zero is written as Chr(0) rather than a space,
-    ''' so the reader gets back 0 instead of 32.
+    ''' Same as WriteParamInString, except that a value Chr cannot take throws.
     ''' </summary>
     Public Function WriteParamInStringA0(ByVal stringa, ByVal value) As String
         Dim tipo As String

@@ -40,7 +40,6 @@ Public Class XLCViewer
     Private Sub XLCViewer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = VarApp.Icon
         Button3.Visible = False
-        Me.Text = VarApp.nome_applicazione + " " + versioneapplicazione + " - " + System.IO.Path.GetFileNameWithoutExtension(TARGETFILE) + "-ET" + CStr(IntX.ECU.ECU_type.valore)
         ' Keeps the path that was loaded. The save dialogs, both on closing and from the save
         ' button, start in its folder.
         ORTARGETFILE = TARGETFILE
@@ -48,6 +47,7 @@ Public Class XLCViewer
         ' "ECU", including the Cancel answer.
         IntX.SOURCE = "XLC"
         LoadXLC(TARGETFILE)
+        Me.Text = VarApp.nome_applicazione + " " + versioneapplicazione + " - " + System.IO.Path.GetFileNameWithoutExtension(TARGETFILE) + "-ET" + CStr(IntX.ECU.ECU_type.valore)
         If Variabili_applicazione.WIZMODE = True Then
             Button3.Visible = True
             Button10.BackgroundImage = My.Resources.Resources.OK
@@ -198,6 +198,8 @@ Public Class XLCViewer
 
         RentaDex_Browser.wrs()
 
+        ' Mono ignores Close on a disabled form.
+        Me.Enabled = True
         Me.Close()
     End Sub
     'salvataggio file

@@ -429,9 +429,10 @@ Public Class MatrixTrim
                 For j = 0 To index
                     Try
                         ' Each trim is written as Chr(v + 128). With values clamped to -50..50 the
-                        ' codes run 78..178. A cell whose conversion throws is left out, which
-                        ' shifts the rest of that line left by one character.
-                        rigadati += Chr(Val(obj(i, j) + 128))
+                        ' codes run 78..178; a "P" cell (255) is written as 255, as the unit stores
+                        ' it. A cell whose conversion throws is left out, which shifts the rest of
+                        ' that line left by one character.
+                        rigadati += Chr(Val(obj(i, j) + IIf(obj(i, j) = 255, 0, 128)))
                     Catch
                     End Try
 
@@ -467,10 +468,12 @@ Public Class MatrixTrim
                 For j = 0 To index
                     Try
                         ' The stored codes carry a +128 offset, so subtracting 128 restores the
-                        ' signed trim. Each file line is one grid column (the first IntMatrix
-                        ' index), and character j is row j. obj holds the IntMatrix array
-                        ' reference, so these writes land in IntMatrix itself.
-                        obj(i, j) = IntX.myasc(Mid(rigadati, j + 1 + SHIFTER, 1)) - 128
+                        ' signed trim; code 255 is a "P" cell and stays 255. Each file line is one
+                        ' grid column (the first IntMatrix index), and character j is row j. obj
+                        ' holds the IntMatrix array reference, so these writes land in IntMatrix
+                        ' itself.
+                        xValueInt = IntX.myasc(Mid(rigadati, j + 1 + SHIFTER, 1))
+                        obj(i, j) = xValueInt - IIf(xValueInt = 255, 0, 128)
                     Catch
                     End Try
                 Next

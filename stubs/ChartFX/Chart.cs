@@ -19,7 +19,8 @@ namespace SysaVo.ChartFX
 		private readonly List<List<double>> values = new List<List<double>>();
 		private readonly List<List<double>> iniValues = new List<List<double>>();
 		private int nValues;
-		private Gallery gallery;
+		// Bars unless set: the designers write Gallery only for the other galleries.
+		private Gallery gallery = Gallery.Bar;
 		private readonly global::SysaVo.ChartFX.GalleryObj.Surface surface = new global::SysaVo.ChartFX.GalleryObj.Surface();
 		private bool invalidatePending;
 		private ChartLayout screen;
@@ -33,9 +34,9 @@ namespace SysaVo.ChartFX
 			IniValue = new ValueCollection(this, true);
 			SerKey = new SeriesKeyCollection();
 			Point = new PointCollection();
-			Series = new SeriesCollection();
-			ConstantLines = new ConstantLineCollection();
-			Stripes = new StripeCollection();
+			Series = new SeriesCollection { Changed = InvalidateOnce };
+			ConstantLines = new ConstantLineCollection { Created = c => c.Changed = InvalidateOnce };
+			Stripes = new StripeCollection { Created = s => s.Changed = InvalidateOnce };
 			Titles = new TitleCollection();
 			AxisX = new Axis();
 			AxisY = new Axis();
@@ -704,14 +705,15 @@ namespace SysaVo.ChartFX
 		{
 			base.OnMouseDown(e);
 			dragSeries = -1;
-			if (!AllowDrag || !AllowEdit || e.Button != MouseButtons.Left || !Category || screen == null) return;
+			// Points move while AllowEdit holds (the callers set AllowDrag with AllowDrop, the control's drag and drop).
+			if (!AllowEdit || e.Button != MouseButtons.Left || !Category || screen == null) return;
 			float best = 36;
 			foreach (int s in VisibleSeries())
 				for (int i = 0; i < nValues; i++)
 				{
 					PointF p = PointPixel(screen, s, i);
 					float d = (p.X - e.X) * (p.X - e.X) + (p.Y - e.Y) * (p.Y - e.Y);
-					if (d <= best) { best = d; dragSeries = s; dragPoint = i; }
+					if (d < best) { best = d; dragSeries = s; dragPoint = i; } // where points coincide, the first series
 				}
 			if (dragSeries >= 0) Capture = true;
 		}

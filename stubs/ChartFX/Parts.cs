@@ -94,6 +94,7 @@ namespace SysaVo.ChartFX
 	public class SeriesAttributes
 	{
 		internal MarkerShape? marker;
+		internal Action Changed;
 		private bool visible = true;
 
 		public Color AlternateColor { get; set; }
@@ -103,25 +104,28 @@ namespace SysaVo.ChartFX
 		public string Legend { get; set; }
 		public short LineWidth { get; set; }
 		public MarkerShape MarkerShape { get { return marker ?? MarkerShape.None; } set { marker = value; } }
-		public bool Visible { get { return visible; } set { visible = value; } }
+		/// <summary>Showing or hiding a series redraws the chart.</summary>
+		public bool Visible { get { return visible; } set { if (visible == value) return; visible = value; if (Changed != null) Changed(); } }
 	}
 
 	/// <summary>Series attributes by index; an index not yet reached is created on first access.</summary>
 	public class SeriesCollection
 	{
 		private readonly List<SeriesAttributes> items = new List<SeriesAttributes>();
+		internal Action Changed;
 
 		public SeriesAttributes this[int index]
 		{
 			get
 			{
-				while (items.Count <= index) items.Add(new SeriesAttributes());
+				while (items.Count <= index) items.Add(new SeriesAttributes { Changed = Changed });
 				return items[index];
 			}
 		}
 
 		public void AddRange(SeriesAttributes[] series)
 		{
+			foreach (SeriesAttributes s in series) s.Changed = Changed;
 			items.AddRange(series);
 		}
 	}
@@ -142,36 +146,43 @@ namespace SysaVo.ChartFX
 	public class ConstantLine
 	{
 		private int width = 1;
+		private double value;
+		internal Action Changed;
 
 		public AxisItem Axis { get; set; }
 		public Color Color { get; set; }
 		public DashStyle Style { get; set; }
 		public string Text { get; set; }
-		public double Value { get; set; }
+		/// <summary>Moving the line redraws the chart.</summary>
+		public double Value { get { return value; } set { this.value = value; if (Changed != null) Changed(); } }
 		public int Width { get { return width; } set { width = value; } }
 	}
 
 	public class Stripe
 	{
 		private bool visible = true;
+		private double from, to;
+		internal Action Changed;
 
 		public AxisItem Axis { get; set; }
 		public Color Color { get; set; }
-		public double From { get; set; }
-		public double To { get; set; }
-		public bool Visible { get { return visible; } set { visible = value; } }
+		/// <summary>Moving or showing the stripe redraws the chart.</summary>
+		public double From { get { return from; } set { from = value; if (Changed != null) Changed(); } }
+		public double To { get { return to; } set { to = value; if (Changed != null) Changed(); } }
+		public bool Visible { get { return visible; } set { visible = value; if (Changed != null) Changed(); } }
 	}
 
 	/// <summary>Items by index, each created on first access (nothing adds them).</summary>
 	public class ItemList<T> where T : new()
 	{
 		internal readonly List<T> items = new List<T>();
+		internal Action<T> Created;
 
 		public T this[int index]
 		{
 			get
 			{
-				while (items.Count <= index) items.Add(new T());
+				while (items.Count <= index) { T item = new T(); if (Created != null) Created(item); items.Add(item); }
 				return items[index];
 			}
 		}
