@@ -245,6 +245,7 @@ Partial Public Class RentaDex_Setwin
                 End Select
                 TabGrid.Refresh()
             Case "comm"
+                IntX.modalita = "RealTime"
                 tempcurr.Text = IntX.temperatura.riduttore.valore & " " & IntX.temperatura.riduttore.unita
                 mapcurr.Text = Format(IntX.pressione.map.valore * IntX.pressione.map.coeff, "0.00") + " " + IntX.pressione.map.unita
                 pgascurr.Text = Format(IntX.pressione.gas.valore * IntX.pressione.gas.coeff, "0.00") + " " + IntX.pressione.gas.unita

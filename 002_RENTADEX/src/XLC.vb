@@ -430,7 +430,8 @@ Module XLC
 
                     For i = 0 To 23
                         For n = 0 To 23
-                            MatrixIntBK(i, n) = (IntX.myasc(Mid(s, (i * 24) + n + 2, 1)) - 128)
+                            MatrixIntBK(i, n) = IntX.myasc(Mid(s, (i * 24) + n + 2, 1))
+                            If MatrixIntBK(i, n) <> 255 Then MatrixIntBK(i, n) -= 128
                         Next n
                     Next i
                     Flag_IntMatrix = True
@@ -851,13 +852,13 @@ Module XLC
         End If
 
         ' And binds tighter than Or: the section is written when connected on that platform, or
-        ' when offline with MatrixIntFlag set. The layout is 576 bytes, row by row, each plus 128,
-        ' after a space pad, matching the reader offset i * 24 + n + 2.
+        ' when offline with MatrixIntFlag set. The layout is 576 bytes, row by row, each plus 128 (a
+        ' "P" cell, 255, as it is), after a space pad, matching the reader offset i * 24 + n + 2.
         If IntX.rs232_connection And IntX.platform = "Platform : oCtANe" Or Not IntX.rs232_connection And MatrixIntFlag Then
             Filestring = " "
             For i = 0 To 23
                 For n = 0 To 23
-                    Filestring = WriteParamInString(Filestring, Chr(MatrixIntBK(i, n) + 128))
+                    Filestring = WriteParamInString(Filestring, Chr(MatrixIntBK(i, n) + IIf(MatrixIntBK(i, n) = 255, 0, 128)))
                 Next n
             Next i
             sr.WriteLine(WriteParam("intmaprpm", Filestring))

@@ -93,6 +93,7 @@ Public Class CalibrationTests
         Dim cartella As String = Global.RENTADEX.My.Application.Info.DirectoryPath
         Dim scheda As String = Path.Combine(cartella, VarApp.nome_applicazione & ".tst")
         Dim registro As String = Path.Combine(cartella, "Test", "ECU", Now.Year & " " & Now.Month)
+        If Directory.Exists(Path.Combine(cartella, "Test")) Then Directory.Delete(Path.Combine(cartella, "Test"), True)
         Dim principale As String = maindir
         maindir = Ambiente.Cartella & "\"
         Directory.CreateDirectory(Path.Combine(Ambiente.Cartella, "Defaults"))

@@ -11,16 +11,20 @@ Public Class MapTests
 
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly sorgente As String
+    ' The switch state (3/6 and 48/6): a write switches the unit to petrol for its time.
+    Private ReadOnly commutatore As Byte()
     Private ReadOnly file As String = Path.Combine(Ambiente.Cartella, "prova" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Simulatore.Connetti()
         sorgente = Unita.SOURCE
+        commutatore = {Leggi(3, 6)(0), Leggi(48, 6)(0)}
         Variabili_applicazione.tipo_grafico = "mappa_base"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Scrivi(3, 6, commutatore(0)) : Scrivi(48, 6, commutatore(1))
         Unita.SOURCE = sorgente
         Unita.modalita = "Idle"
         Threading.Thread.CurrentThread.CurrentCulture = cultura

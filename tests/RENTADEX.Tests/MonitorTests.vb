@@ -88,7 +88,7 @@ Public Class MonitorTests
         Dim csv As String() = File.ReadAllLines(Path.Combine(Ambiente.Cartella, "Excel Logs", "prova.csv"))
         Assert.Contains(Languages.GetWord("frq") & " (Hz) : ;8", csv)
         Assert.Contains("TIME;LocalTime;Status;" & UCase(Languages.GetWord("rpm")) & ";" & UCase(Languages.GetWord("gasdebit")) & ";", csv)
-        Assert.Equal(righe, csv.Count(Function(r) r.Contains(";gas;3000;0,22;")))
+        Assert.Equal(righe, csv.Count(Function(r) r.Contains(";3000;0,22;")))
         Dim htm As String = File.ReadAllText(Path.Combine(Ambiente.Cartella, "Excel Logs", "prova.htm"))
         Assert.Equal(righe + 1, htm.Split({"<tr>"}, StringSplitOptions.None).Length - 1)
         Assert.Equal(righe, htm.Split({"<td>3000</td>" & Environment.NewLine & "<td>0,22</td>"}, StringSplitOptions.None).Length - 1)

@@ -12,16 +12,22 @@ Public Class SetwinTests
     Private ReadOnly matrice As Boolean = Variabili_applicazione.MatrixIntFlag
     Private ReadOnly sorgente As String = Unita.SOURCE
     Private ReadOnly principale As RentaDex_Browser = Global.RENTADEX.My.MyProject.Forms.RentaDex_Browser
+    ' The banks these tests change in the unit, put back after each test.
+    Private ReadOnly banchi As Integer() = {0, 1, 3, 48, 51, 83, 86}
+    Private ReadOnly memoria As Byte()()
 
     Public Sub New()
-        ' The boot form's culture (comma decimals) and the source the main window's connect sets.
+        ' The boot form's culture: the pages show and read comma decimals.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Simulatore.Connetti()
-        Unita.SOURCE = "ECU"
+        memoria = banchi.Select(Function(b) Leggi(b, 0, 256)).ToArray()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         principale.settaggio.Hide()
+        For i = 0 To banchi.Length - 1
+            Scrivi(banchi(i), 0, memoria(i))
+        Next
         Variabili_applicazione.ModType = modo
         Variabili_applicazione.MatrixIntFlag = matrice
         Unita.SOURCE = sorgente
@@ -100,7 +106,6 @@ Public Class SetwinTests
         Scrivi(48, 21, 64)
         Dim w = Apri("diagnosi")
         Assert.Equal({"Errori attuali (2)", "", Unita.ErrTredSens, Unita.ErrTgasSens, "", "Errori memorizzati (1)", "", Unita.ErrTredSens}, w.lb.Items.Cast(Of String))
-        Scrivi(0, 252, 0)
     End Sub
 
     <Theory>
@@ -108,6 +113,7 @@ Public Class SetwinTests
     <InlineData("ridutt", 0, 211, 33, "Label133", "33°C")>
     <InlineData("livello", 0, 218, 196, "signvalx", "2,50 V")>
     Public Sub PaginaMostraValoriCorrenti(ByVal pagina As String, ByVal banco As Integer, ByVal indirizzo As Integer, ByVal valore As Byte, ByVal nome As String, ByVal atteso As String)
+        Unita.modalita = "Idle"
         Dim w = Apri(pagina)
         Scrivi(banco, indirizzo, valore, 9)
         Assert.True(Attendi(Function() Campo(w, nome).Text = atteso, 5))
