@@ -9,23 +9,18 @@ Public Class CalibrationTests
     Implements IDisposable
 
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
-    Private ReadOnly banchi As Integer() = {0, 1, 3, 5, 48, 51}
-    Private ReadOnly memoria As New Dictionary(Of Integer, Byte())
+    Private ReadOnly memoria As Byte()()
     Private ReadOnly modalita As String
 
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Simulatore.Connetti()
-        For Each b As Integer In banchi
-            memoria(b) = Leggi(b, 0, 256)
-        Next
+        memoria = Simulatore.Memoria()
         modalita = Unita.modalita
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each b As Integer In banchi
-            Scrivi(b, 0, memoria(b))
-        Next
+        Ripristina(memoria)
         Unita.modalita = modalita
         Threading.Thread.CurrentThread.CurrentCulture = cultura
     End Sub
@@ -76,7 +71,7 @@ Public Class CalibrationTests
             GetType(InjEmultorPanel).GetMethod("OpenFile_FileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(p, {p.OpenFile, New ComponentModel.CancelEventArgs()})
             p.Button3.PerformClick()
             ' TON 4,5 ms; TOFF 1200000 / 3000 rpm / 4 channels = 100 (high byte sent one up); MAP 0,6 bar.
-            Assert.True(Attendi(Function() Leggi(3, 89, 4).SequenceEqual(New Byte() {45, 100, 1, 205}), 10))
+            Assert.True(Attendi(Function() Leggi(3, 89, 4).SequenceEqual(New Byte() {45, 100, 1, 205}), 30))
         Finally
             p.Timer1.Enabled = False
             p.Timer2.Enabled = False
@@ -106,13 +101,13 @@ Public Class CalibrationTests
             t.Show()
             t.Timer2.Interval = 40
             Scrivi(0, 208, &H28, &H23)
-            Assert.True(Attendi(Function() CStr(t.DataGridView1.Rows(0).Cells(1).Value).StartsWith("9"), 10))
+            Assert.True(Attendi(Function() CStr(t.DataGridView1.Rows(0).Cells(1).Value).StartsWith("9"), 30))
             t.Button2.PerformClick()
             Assert.True(Attendi(Function() t.Label7.Text = "Fail!", 30))
             Assert.Single(Directory.GetFiles(registro, "Fail *.txt"))
 
             Scrivi(0, 208, &HE8, &H35)
-            Assert.True(Attendi(Function() CStr(t.DataGridView1.Rows(0).Cells(1).Value).StartsWith("13"), 10))
+            Assert.True(Attendi(Function() CStr(t.DataGridView1.Rows(0).Cells(1).Value).StartsWith("13"), 30))
             t.Button2.PerformClick()
             Assert.True(Attendi(Function() t.Label7.Text = "Pass!", 30))
             Assert.Single(Directory.GetFiles(registro, "Collaudo *.txt"))

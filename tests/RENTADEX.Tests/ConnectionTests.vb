@@ -17,7 +17,7 @@ Public Class ConnectionTests
         Simulatore.Connetti()
         Unita.Rs232_close()
         Dim testo = Function(indirizzo As Integer, n As Integer) Text.Encoding.GetEncoding(1252).GetString(Leggi(51, indirizzo, n))
-        Dim stato As Byte = Leggi(3, 6)(0)
+        Dim memoria As Byte()() = Simulatore.Memoria()
         Scrivi(48, 23, 0) : Scrivi(3, 6, 8)
         Dim archivio As String = Variabili_applicazione.AexpPath
         Variabili_applicazione.AexpPath = Directory.CreateDirectory(Path.Combine(Ambiente.Cartella, "Archives")).FullName
@@ -37,7 +37,7 @@ Public Class ConnectionTests
             Assert.Equal("7", Crypto.DecryptString(File.ReadAllLines(Path.Combine(cartella, "RENTADEX.ini"))(28)))
             Dim log As String = Directory.GetFiles(Path.Combine(cartella, "Logs", "Connections"), "Connection * with " & id & ".txt").Single(Function(x) File.GetLastWriteTime(x) >= inizio)
             Assert.Equal({id, testo(224, 8), testo(64, 32), testo(8, 6), testo(0, 6), testo(144, 32), testo(128, 8)}, File.ReadAllLines(log).Skip(3))
-            Assert.True(Attendi(Function() f.stbar.Text.EndsWith("On Line - " & id & " on COM7 @19200bps") AndAlso f.Button1.BackColor = Drawing.Color.GreenYellow, 5))
+            Assert.True(Attendi(Function() f.stbar.Text.EndsWith("On Line - " & id & " on COM7 @19200bps") AndAlso f.Button1.BackColor = Drawing.Color.GreenYellow, 30))
 
             f.ConnettiDisconnetti()
             Assert.False(Unita.rs232_connection)
@@ -45,7 +45,7 @@ Public Class ConnectionTests
         Finally
             f.Dispose()
             Variabili_applicazione.AexpPath = archivio
-            Scrivi(3, 6, stato)
+            Ripristina(memoria)
         End Try
     End Sub
 

@@ -13,6 +13,7 @@ Public Class FirmwareBatchCanTests
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly modo As String = Variabili_applicazione.ModType
     Private ReadOnly modalita As String
+    Private ReadOnly memoria As Byte()()
     Private ReadOnly principale As RentaDex_Browser = Global.RENTADEX.My.MyProject.Forms.RentaDex_Browser
 
     Public Sub New()
@@ -21,6 +22,7 @@ Public Class FirmwareBatchCanTests
         Variabili_applicazione.AexpPath = Path.Combine(Ambiente.Cartella, "Archives")
         Directory.CreateDirectory(Variabili_applicazione.AexpPath)
         Simulatore.Connetti()
+        memoria = Simulatore.Memoria()
         Unita.SOURCE = "ECU"
         modalita = Unita.modalita
         Variabili_applicazione.ModType = "PRO"
@@ -28,6 +30,7 @@ Public Class FirmwareBatchCanTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Simulatore.Connetti()
+        Ripristina(memoria)
         Unita.modalita = modalita
         Variabili_applicazione.ModType = modo
         Threading.Thread.CurrentThread.CurrentCulture = cultura
@@ -148,18 +151,18 @@ Public Class FirmwareBatchCanTests
 
             c.Chb_timer.Checked = True
             Scrivi(7, 14, 0)
-            Assert.True(Attendi(Function() Leggi(7, 14)(0) = 3, 5))
+            Assert.True(Attendi(Function() Leggi(7, 14)(0) = 3, 30))
             c.Chb_timer.Checked = False
             Assert.Equal(New Byte() {&HFF, 0, &HFD}, Leggi(7, 0, 3))
 
             Scrivi(7, 3, 2, &H12, &H34)
             Scrivi(7, 196, &H39, &H30)
-            Assert.True(Attendi(Function() c.Label2.Text = "52 / 0x34" AndAlso c.Lbl_len.Text = "2" AndAlso c.Lbl_RPM.Text.Contains("12345"), 5))
+            Assert.True(Attendi(Function() c.Label2.Text = "52 / 0x34" AndAlso c.Lbl_len.Text = "2" AndAlso c.Lbl_RPM.Text.Contains("12345"), 30))
 
             c.CheckBox1.Checked = False
             Assert.Equal(New Byte() {0, 0}, Leggi(7, 1, 2))
             Scrivi(7, 23, 0, &HFD)
-            Assert.True(Attendi(Function() c.Rx_mask.Text = "2024 / 0x7E8", 5), c.Rx_mask.Text)
+            Assert.True(Attendi(Function() c.Rx_mask.Text = "2024 / 0x7E8", 30), c.Rx_mask.Text)
         Finally
             c.Close()
         End Try

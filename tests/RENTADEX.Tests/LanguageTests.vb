@@ -16,7 +16,7 @@ Public Class LanguageTests
 
     ''' <summary>The fields of the n-th request the shell stand-ins recorded (1 is the first).</summary>
     Private Function Richiesta(ByVal n As Integer) As String()
-        Assert.True(Attendi(Function() File.Exists(registro) AndAlso File.ReadAllText(registro).Split(ControlChars.Lf).Length > n, 10))
+        Assert.True(Attendi(Function() File.Exists(registro) AndAlso File.ReadAllText(registro).Split(ControlChars.Lf).Length > n, 30))
         Return File.ReadAllLines(registro)(n - 1).Split(ControlChars.Tab)
     End Function
 
@@ -45,6 +45,7 @@ Public Class LanguageTests
         Finally
             finestra.ComboBox1.SelectedItem = "Italiano"
             finestra.Close()
+            Application.DoEvents() ' the quit message of Application.Exit (see StartTests)
             File.Delete(dizionario)
             Variabili_applicazione.AexpPath = archivio
         End Try

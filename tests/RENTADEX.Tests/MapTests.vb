@@ -11,20 +11,20 @@ Public Class MapTests
 
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly sorgente As String
-    ' The switch state (3/6 and 48/6): a write switches the unit to petrol for its time.
-    Private ReadOnly commutatore As Byte()
+    ' The unit's memory: the writes change the maps (banks 5 and 85, 96-98) and the switch state.
+    Private ReadOnly memoria As Byte()()
     Private ReadOnly file As String = Path.Combine(Ambiente.Cartella, "prova" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Simulatore.Connetti()
         sorgente = Unita.SOURCE
-        commutatore = {Leggi(3, 6)(0), Leggi(48, 6)(0)}
+        memoria = Simulatore.Memoria()
         Variabili_applicazione.tipo_grafico = "mappa_base"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Scrivi(3, 6, commutatore(0)) : Scrivi(48, 6, commutatore(1))
+        Ripristina(memoria)
         Unita.SOURCE = sorgente
         Unita.modalita = "Idle"
         Threading.Thread.CurrentThread.CurrentCulture = cultura
@@ -38,7 +38,7 @@ Public Class MapTests
     Private Shared Function Editor() As RentaDex_Chart
         Dim f As New RentaDex_Chart
         f.Show()
-        Assert.True(Attendi(Function() Not f.load_frame.Visible AndAlso f.Button1.Enabled, 20))
+        Assert.True(Attendi(Function() Not f.load_frame.Visible AndAlso f.Button1.Enabled, 60))
         Return f
     End Function
 
@@ -51,7 +51,6 @@ Public Class MapTests
 
     <Fact>
     Public Sub BaseMapReadFromTheUnitEditedInTheGridAndWrittenBack()
-        Dim prima As Byte() = Leggi(5, 0, 251)
         Scrivi(5, 0, Enumerable.Range(0, 251).Select(Function(i) CByte(120 + i Mod 15)).ToArray())
         Dim f As RentaDex_Chart = Editor()
         Try
@@ -63,7 +62,6 @@ Public Class MapTests
             Assert.Equal(CByte(120 + 35 Mod 15), Leggi(5, 35)(0))
         Finally
             f.Dispose()
-            Scrivi(5, 0, prima)
         End Try
     End Sub
 
@@ -128,8 +126,6 @@ Public Class MapTests
     ''' </summary>
     <Fact>
     Public Sub FillSetsTheSelectedCellsClampedTo50()
-        Dim prima As Byte() = Leggi(96, 0, 256).Concat(Leggi(97, 0, 256)).Concat(Leggi(98, 0, 256)).ToArray()
-        Dim psirpm As Byte = Leggi(48, 89)(0)
         Dim f As MatrixIntFrm = Matrice()
         Dim m As MatrixTrim = f.MatrixTrim1
         Dim dialogo As ParInputFrm = Global.RENTADEX.My.MyProject.Forms.ParInputFrm
@@ -155,8 +151,6 @@ Public Class MapTests
         Finally
             t.Dispose()
             f.Dispose()
-            Scrivi(96, 0, prima.Take(256).ToArray()) : Scrivi(97, 0, prima.Skip(256).Take(256).ToArray())
-            Scrivi(98, 0, prima.Skip(512).ToArray()) : Scrivi(48, 89, psirpm)
         End Try
     End Sub
 

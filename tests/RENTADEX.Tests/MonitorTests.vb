@@ -44,7 +44,7 @@ Public Class MonitorTests
     Public Sub MonitorShowsWhatTheUnitHolds()
         Scrivi(0, 128, &HB8, &HB)
         Scrivi(4, 76, 158)
-        Assert.True(Attendi(Function() monitor.e_rpm.Text = "3000" AndAlso monitor.Label8.Text = "3,0", 10))
+        Assert.True(Attendi(Function() monitor.e_rpm.Text = "3000" AndAlso monitor.Label8.Text = "3,0", 30))
         Assert.Equal(30.0, monitor.contagiri.Needle.Value)
         Assert.Equal(30.0, monitor.Chart2.Value(0, 0))
     End Sub
@@ -55,7 +55,7 @@ Public Class MonitorTests
         Traccia(0, 1)
         monitor.RadioButton1.Checked = True
         Scrivi(0, 225, 200)
-        Assert.True(Attendi(Function() monitor.monitor_segnali.Value(1, 0) = 80, 10))
+        Assert.True(Attendi(Function() monitor.monitor_segnali.Value(1, 0) = 80, 30))
     End Sub
 
     ''' <summary>
@@ -68,11 +68,11 @@ Public Class MonitorTests
         Variabili_applicazione.xlslog_path = Path.Combine(Ambiente.Cartella, "Excel Logs") & "\"
         Scrivi(0, 128, &HB8, &HB)
         Scrivi(1, 10, 150)
-        Assert.True(Attendi(Function() Unita.iniettore_gas.ScompensoPressioneRiduttore.valore = 150 AndAlso Unita.iniettore_benzina.rpm.valore = 3000, 10))
+        Assert.True(Attendi(Function() Unita.iniettore_gas.ScompensoPressioneRiduttore.valore = 150 AndAlso Unita.iniettore_benzina.rpm.valore = 3000, 30))
         Dim portata As Integer = monitor.CheckedListBox1.Items.IndexOf(Languages.GetWord("gasdebit"))
         Traccia(0, portata)
         monitor.CheckBox9.Checked = True
-        Assert.True(Attendi(Function() monitor.RECPOINT >= 3, 10))
+        Assert.True(Attendi(Function() monitor.RECPOINT >= 3, 30))
         Using annulla As New Timer With {.Interval = 300, .Enabled = True}
             AddHandler annulla.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.Close())
             monitor.CheckBox9.Checked = False

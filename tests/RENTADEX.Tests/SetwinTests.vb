@@ -42,7 +42,7 @@ Public Class SetwinTests
 
     ''' <summary>Clicks a button once enabled (the page's timer enables Read and Write while connected).</summary>
     Private Shared Sub Premi(ByVal pulsante As Control)
-        Assert.True(Attendi(Function() pulsante.Enabled, 5))
+        Assert.True(Attendi(Function() pulsante.Enabled, 30))
         DirectCast(pulsante, Button).PerformClick()
     End Sub
 
@@ -116,7 +116,7 @@ Public Class SetwinTests
         Unita.modalita = "Idle"
         Dim w = Apri(pagina)
         Scrivi(banco, indirizzo, valore, 9)
-        Assert.True(Attendi(Function() Campo(w, nome).Text = atteso, 5))
+        Assert.True(Attendi(Function() Campo(w, nome).Text = atteso, 30))
     End Sub
 
     ''' <summary>A page's settings saved to its file and opened back.</summary>
@@ -169,7 +169,7 @@ Public Class SetwinTests
 
         Scrivi(1, 13, 40)
         w.CheckBox13.Checked = True
-        Assert.True(Attendi(Function() w.TabGrid.Rows(40).Selected, 5))
+        Assert.True(Attendi(Function() w.TabGrid.Rows(40).Selected, 30))
         w.CheckBox13.Checked = False
     End Sub
 

@@ -81,4 +81,19 @@ Module Simulatore
         Richiesta("set " & banco & " " & indirizzo & " " & String.Join(" ", valori.Select(Function(v) v.ToString("X2"))))
     End Sub
 
+    ''' <summary>The unit's whole memory (128 banks), for Ripristina.</summary>
+    Public Function Memoria() As Byte()()
+        Return Enumerable.Range(0, 128).Select(Function(b) Leggi(b, 0, 256)).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' Puts back the banks changed since Memoria: what a test writes and what the program writes on
+    ''' its path (a write to the unit can leave it switched to petrol, the flag written on connecting).
+    ''' </summary>
+    Public Sub Ripristina(ByVal memoria As Byte()())
+        For b As Integer = 0 To 127
+            If Not Leggi(b, 0, 256).SequenceEqual(memoria(b)) Then Scrivi(b, 0, memoria(b))
+        Next
+    End Sub
+
 End Module

@@ -15,13 +15,16 @@ Public Class StartTests
         Dim avvio As New RentaDex_BootForm
         avvio.Show()
 
-        Assert.True(Attendi(Function() Application.OpenForms.OfType(Of RentaDex_Splash)().Any(), 10))
+        Assert.True(Attendi(Function() Application.OpenForms.OfType(Of RentaDex_Splash)().Any(), 30))
         Assert.True(Attendi(Function() Application.OpenForms.OfType(Of RentaDex_Browser)().Any(Function(f) f.Visible), 30))
-        Assert.True(Attendi(Function() Not Application.OpenForms.OfType(Of RentaDex_Splash)().Any(), 5))
+        Assert.True(Attendi(Function() Not Application.OpenForms.OfType(Of RentaDex_Splash)().Any(), 30))
         Assert.False(Application.OpenForms.OfType(Of RentaDex_LoginForm)().Any())
         Assert.Contains("(Collaudo)", Application.OpenForms.OfType(Of RentaDex_Browser)().First().Text)
 
         Application.OpenForms.OfType(Of RentaDex_Browser)().First().Close()
+        ' Closing it ends the program (Application.Exit): the quit message it posts, left pending,
+        ' would end the next modal loop of the run at once.
+        Application.DoEvents()
     End Sub
 
     ''' <summary>

@@ -126,9 +126,6 @@ Public Class XlcTests
             Assert.Equal({"1.2", "1.2\CD456EF"}, fiat.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
 
             albero.SelectedNode = fiat.Nodes(1).Nodes(0)
-            ' A main window closed by an earlier test leaves a quit message that would end the
-            ' question's modal loop at once.
-            Application.DoEvents()
             Using risposta As New Timer With {.Interval = 200, .Enabled = True}
                 AddHandler risposta.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
                 Browser.DelConfFile()
@@ -148,20 +145,25 @@ Public Class XlcTests
     <Fact>
     Public Sub ReadFromTheUnitAndWriteAFileToIt()
         Simulatore.Connetti()
+        Dim memoria As Byte()() = Simulatore.Memoria()
         Dim tc As IntX.segnale = Unita.commutatore.tcomm
-        Simulatore.Scrivi(tc.banco, tc.indirizzo, 33)
-        Languages.ReadConfigFromECU()
-        Assert.Equal(33, tc.valore)
+        Try
+            Simulatore.Scrivi(tc.banco, tc.indirizzo, 33)
+            Languages.ReadConfigFromECU()
+            Assert.Equal(33, tc.valore)
 
-        tc.valore = 47
-        Dim percorso As String = Path.Combine(Cartella("scrivi"), "Scrivi.xlc")
-        XLC.SalvaConfig(percorso)
-        tc.valore = 0
-        Browser.ShowConfig(percorso)
-        Vista.Button10.PerformClick()
+            tc.valore = 47
+            Dim percorso As String = Path.Combine(Cartella("scrivi"), "Scrivi.xlc")
+            XLC.SalvaConfig(percorso)
+            tc.valore = 0
+            Browser.ShowConfig(percorso)
+            Vista.Button10.PerformClick()
 
-        Assert.Equal(47, Simulatore.Leggi(tc.banco, tc.indirizzo)(0))
-        Assert.False(Vista.Visible)
+            Assert.Equal(47, Simulatore.Leggi(tc.banco, tc.indirizzo)(0))
+            Assert.False(Vista.Visible)
+        Finally
+            Simulatore.Ripristina(memoria)
+        End Try
     End Sub
 
     ''' <summary>
