@@ -10,14 +10,14 @@ Public Class MonitorTests
 
     Private ReadOnly cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
     Private ReadOnly cartellaLog As String = Variabili_applicazione.xlslog_path
-    ' rpm (0/128, 2 bytes), IntegratoreMappa (4/76), ScompensoPressioneRiduttore (1/10), MAP (0/225)
-    Private ReadOnly prima As Byte()()
+    ' The unit's memory: the tests change rpm, integrators, pressure, MAP and the switch state.
+    Private ReadOnly memoria As Byte()()
     Private ReadOnly monitor As RentaDex_RTMonitor
 
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Simulatore.Connetti()
-        prima = {Leggi(0, 128, 2), Leggi(4, 76), Leggi(1, 10), Leggi(0, 225)}
+        memoria = Simulatore.Memoria()
         monitor = Global.RENTADEX.My.MyProject.Forms.RentaDex_RTMonitor
         monitor.Show()
         Assert.True(monitor.CheckBox10.Checked)
@@ -25,7 +25,7 @@ Public Class MonitorTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         monitor.Close()
-        Scrivi(0, 128, prima(0)) : Scrivi(4, 76, prima(1)) : Scrivi(1, 10, prima(2)) : Scrivi(0, 225, prima(3))
+        Ripristina(memoria)
         Variabili_applicazione.xlslog_path = cartellaLog
         Threading.Thread.CurrentThread.CurrentCulture = cultura
     End Sub
@@ -42,6 +42,7 @@ Public Class MonitorTests
     ''' <summary>Dial, LCD label and integrator label follow values set in the unit while it runs.</summary>
     <Fact>
     Public Sub MonitorShowsWhatTheUnitHolds()
+        Scrivi(3, 6, 8) ' on gas: else the integrator labels show "-"
         Scrivi(0, 128, &HB8, &HB)
         Scrivi(4, 76, 158)
         Assert.True(Attendi(Function() monitor.e_rpm.Text = "3000" AndAlso monitor.Label8.Text = "3,0", 30))
