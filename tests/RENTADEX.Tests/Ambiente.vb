@@ -33,4 +33,14 @@ Module Ambiente
         Return True
     End Function
 
+    ''' <summary>Runs a private event handler of the form or control, as its event does.</summary>
+    Public Sub Gestore(ByVal oggetto As Object, ByVal nome As String, ByVal e As EventArgs, Optional ByVal mittente As Object = Nothing)
+        oggetto.GetType().GetMethod(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(oggetto, {mittente, e})
+    End Sub
+
+    ''' <summary>Raises an event as the control itself does (its protected On... method).</summary>
+    Public Sub Solleva(ByVal oggetto As Object, ByVal evento As String, ByVal argomenti As EventArgs)
+        oggetto.GetType().GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oggetto, {argomenti})
+    End Sub
+
 End Module

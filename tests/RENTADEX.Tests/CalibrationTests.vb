@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Auto-calibration (I6PCS_Acquisizione), injector emulator (InjEmultorPanel) and production test
@@ -68,7 +67,7 @@ Public Class CalibrationTests
         Try
             p.Show()
             p.OpenFile.FileName = csv
-            GetType(InjEmultorPanel).GetMethod("OpenFile_FileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(p, {p.OpenFile, New ComponentModel.CancelEventArgs()})
+            Gestore(p, "OpenFile_FileOk", New ComponentModel.CancelEventArgs(), p.OpenFile)
             p.Button3.PerformClick()
             ' TON 4,5 ms; TOFF 1200000 / 3000 rpm / 4 channels = 100 (high byte sent one up); MAP 0,6 bar.
             Assert.True(Attendi(Function() Leggi(3, 89, 4).SequenceEqual(New Byte() {45, 100, 1, 205}), 30))

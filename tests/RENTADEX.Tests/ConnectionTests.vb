@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Connecting to the ECU (the simulator) through the main window and IntX/Rs232, the reply frames
@@ -81,11 +80,10 @@ Public Class ConnectionTests
     <Fact>
     Public Sub TheSixthWindowWithLostPingsDropsTheLink()
         Simulatore.Connetti()
-        Dim campiona As MethodInfo = GetType(IntX).GetMethod("Connectionsampler_Tick", BindingFlags.Instance Or BindingFlags.NonPublic)
         Dim finestra = Sub(pings As Integer, risposte As Integer)
                            Unita.PINGCOUNTER = pings
                            Unita.PINGSUCCESS = risposte
-                           campiona.Invoke(Unita, {Nothing, EventArgs.Empty})
+                           Gestore(Unita, "Connectionsampler_Tick", EventArgs.Empty)
                        End Sub
         Unita.COMFAILCOUNTER = 0
         Using chiudi As New Timer With {.Interval = 200, .Enabled = True}

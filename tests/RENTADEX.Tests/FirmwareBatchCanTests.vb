@@ -1,6 +1,5 @@
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' Firmware update (Setwin page "firmware"), batch commands and .bsf scripts (RentaDex_BatchComm)
@@ -34,11 +33,6 @@ Public Class FirmwareBatchCanTests
         Unita.modalita = modalita
         Variabili_applicazione.ModType = modo
         Threading.Thread.CurrentThread.CurrentCulture = cultura
-    End Sub
-
-    ''' <summary>Runs a form's private event handler, as its dialog would on OK.</summary>
-    Private Shared Sub Evento(ByVal f As Form, ByVal gestore As String, ByVal dialogo As Object)
-        f.GetType().GetMethod(gestore, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {dialogo, New CancelEventArgs()})
     End Sub
 
     ''' <summary>Runs an action while a timer answers the message boxes it shows.</summary>
@@ -79,7 +73,7 @@ Public Class FirmwareBatchCanTests
         Try
             Variabili_applicazione.filetype = "Firm"
             w.OpenFile.FileName = hex
-            Evento(w, "OpenFile_FileOk", w.OpenFile)
+            Gestore(w, "OpenFile_FileOk", New CancelEventArgs(), w.OpenFile)
             w.label74.Text = ""
             w.Button23.PerformClick()
 
@@ -106,13 +100,13 @@ Public Class FirmwareBatchCanTests
         b.process.Text = "rwr"
         b.parameters.Text = "7,41,77"
         b.SaveFile.FileName = script
-        Evento(b, "SaveFile_FileOk", b.SaveFile)
+        Gestore(b, "SaveFile_FileOk", New CancelEventArgs(), b.SaveFile)
         Assert.Equal({"rwr", "7,41,77"}, Crypto.ApriScriptFile(script).Take(2))
         Assert.DoesNotContain("7,41,77", File.ReadAllText(script))
 
         Scrivi(7, 41, 0)
         b.OpenFile.FileName = script
-        ChiudendoMessaggi(Sub() Evento(b, "OpenFile_FileOk", b.OpenFile))
+        ChiudendoMessaggi(Sub() Gestore(b, "OpenFile_FileOk", New CancelEventArgs(), b.OpenFile))
         Assert.Equal(77, Leggi(7, 41)(0))
         Assert.True(b.IsDisposed)
     End Sub

@@ -1,6 +1,5 @@
 Imports System.ComponentModel
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>
 ''' The gas base map editor (RentaDex_Chart) and the trim matrix (MatrixIntFrm / MatrixTrim): the
@@ -28,11 +27,6 @@ Public Class MapTests
         Unita.SOURCE = sorgente
         Unita.modalita = "Idle"
         Threading.Thread.CurrentThread.CurrentCulture = cultura
-    End Sub
-
-    ''' <summary>Runs a private event handler of the form or control, as its event does.</summary>
-    Private Shared Sub Gestore(ByVal oggetto As Object, ByVal nome As String, ByVal e As EventArgs)
-        oggetto.GetType().GetMethod(nome, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(oggetto, {Nothing, e})
     End Sub
 
     Private Shared Function Editor() As RentaDex_Chart
@@ -134,7 +128,7 @@ Public Class MapTests
                                If Not dialogo.Visible Then Return
                                t.Stop()
                                dialogo.TextBox1.Text = "80"
-                               dialogo.GetType().GetMethod("TextBox1_KeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dialogo, {dialogo.TextBox1, New KeyPressEventArgs(ChrW(13))})
+                               Gestore(dialogo, "TextBox1_KeyPress", New KeyPressEventArgs(ChrW(13)), dialogo.TextBox1)
                            End Sub
         Try
             m.Button2.PerformClick()

@@ -83,7 +83,7 @@ Public Class MonitorTests
         For Each tipo As Integer In {1, 2}
             monitor.SaveFile.FilterIndex = tipo
             monitor.SaveFile.FileName = Variabili_applicazione.xlslog_path & "prova"
-            GetType(FileDialog).GetMethod("OnFileOk", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(monitor.SaveFile, {New CancelEventArgs()})
+            Solleva(monitor.SaveFile, "FileOk", New CancelEventArgs())
         Next
 
         Dim csv As String() = File.ReadAllLines(Path.Combine(Ambiente.Cartella, "Excel Logs", "prova.csv"))

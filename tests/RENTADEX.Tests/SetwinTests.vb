@@ -12,22 +12,19 @@ Public Class SetwinTests
     Private ReadOnly matrice As Boolean = Variabili_applicazione.MatrixIntFlag
     Private ReadOnly sorgente As String = Unita.SOURCE
     Private ReadOnly principale As RentaDex_Browser = Global.RENTADEX.My.MyProject.Forms.RentaDex_Browser
-    ' The banks these tests change in the unit, put back after each test.
-    Private ReadOnly banchi As Integer() = {0, 1, 3, 48, 51, 83, 86}
+    ' The unit's memory, put back after each test.
     Private ReadOnly memoria As Byte()()
 
     Public Sub New()
         ' The boot form's culture: the pages show and read comma decimals.
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
         Simulatore.Connetti()
-        memoria = banchi.Select(Function(b) Leggi(b, 0, 256)).ToArray()
+        memoria = Simulatore.Memoria()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         principale.settaggio.Hide()
-        For i = 0 To banchi.Length - 1
-            Scrivi(banchi(i), 0, memoria(i))
-        Next
+        Ripristina(memoria)
         Variabili_applicazione.ModType = modo
         Variabili_applicazione.MatrixIntFlag = matrice
         Unita.SOURCE = sorgente
@@ -49,11 +46,6 @@ Public Class SetwinTests
     Private Shared Function Campo(ByVal w As Form, ByVal nome As String) As Control
         Return w.Controls.Find(nome, True).Single()
     End Function
-
-    ''' <summary>Raises an event as the control itself does (its protected On... method).</summary>
-    Private Shared Sub Solleva(ByVal oggetto As Object, ByVal evento As String, ByVal argomenti As EventArgs)
-        oggetto.GetType().GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oggetto, {argomenti})
-    End Sub
 
     ''' <summary>Confirms a file dialog on a file, as its OK button does.</summary>
     Private Shared Sub Scegli(ByVal dialogo As FileDialog, ByVal nome As String)
