@@ -93,8 +93,10 @@ Public Class InjEmultorPanel
         ' as 1 channel so the division never uses zero.
         NINJ = Val(BCHEN.Text)
         If NINJ = 0 Then NINJ = 1
-        ' The rpm comes from Label3 as it stands on entry. Label3 is refreshed from TrackBar1 only
-        ' after the write, and only while playback is stopped.
+        ' The rpm comes from Label3, refreshed from TrackBar1 first while playback is stopped.
+        If Timer1.Enabled = False Then
+            Label3.Text = TrackBar1.Value * 100
+        End If
         If Label3.Text > 0 Then
             ' Off time is 1200000 / rpm, shared across the enabled channels. 1000 rpm with 4
             ' channels gives 300.
@@ -129,9 +131,6 @@ Public Class InjEmultorPanel
             IntX.TrasmettiScrittureSegnaliQuick()
         Catch
         End Try
-        If Timer1.Enabled = False Then
-            Label3.Text = TrackBar1.Value * 100
-        End If
         ' Slider units are tenths for opening time and hundredths for MAP. TrackBar2 at 30 shows
         ' "3.0"; TrackBar3 at 150 shows "1.50".
         Label4.Text = Format((TrackBar2.Value / 10), "0.0")

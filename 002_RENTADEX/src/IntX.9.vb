@@ -36,11 +36,12 @@ Partial Public Class IntX
 
 #Region "Caratteri e bit"
     ''' <summary>
-    ''' The byte value of the first character, in the code page of chrx (the one Chr uses). An
-    ''' empty text gives a space, the padding of the ECU strings.
+    ''' The byte value of the first character, in the code page of chrx (the one Chr uses).
+    ''' Nothing gives a space, the padding of the ECU strings; an empty text raises as Asc does.
     ''' </summary>
     Public Function myasc(ByVal carattere As String) As Integer
-        If carattere Is Nothing OrElse carattere.Length = 0 Then Return 32
+        If carattere Is Nothing Then Return 32
+        If carattere.Length = 0 Then Return Asc(carattere)
         Return chrx.GetBytes(carattere.Substring(0, 1))(0)
     End Function
 

@@ -110,8 +110,8 @@ Partial Public Class RentaDex_Setwin
         AcquisizBenzMinRpmMax = Val(TextBox15.Text)    '"AquisizBenzRpmMax=1500"
         AcquisizBenzMinMapMin = (TextBox16.Text) * 100     '"AquisizBenzMapMin=20.5"
         AcquisizBenzMinMapMax = (TextBox17.Text) * 100     '"AquisizBenzMapMax=40.5"
-        AcquisizBenzMinTempoMin = Val(TextBox19.Text) * 10    '"AquisizBenzTempoMin=3"
-        AcquisizBenzMinTempoMax = Val(TextBox18.Text) * 10    '"AquisizBenzTempoMax=7"
+        AcquisizBenzMinTempoMin = (TextBox19.Text) * 10    '"AquisizBenzTempoMin=3"
+        AcquisizBenzMinTempoMax = (TextBox18.Text) * 10    '"AquisizBenzTempoMax=7"
         CalGasRegMapMin = (TextBox42.Text) * 100     '"AquisizBenzMapRif=30"
         AcquisizBenzMinNScan = Val(TextBox20.Text)     '"AquisizBenzNScan=7"
 

@@ -219,6 +219,8 @@ Partial Public Class RentaDex_Browser
         RefreshForm(RentaDex_Wizard,ToolTip1)
         RefreshForm(RentaDex_InjCurveEditor,ToolTip1)
         menubrowserbuild()
+        ' As on connecting: re-texting RentaDex_Setwin leaves "RealTimeX" from its real-time box.
+        IntX.modalita = "Idle"
       End If
       TreeView1.ExpandAll()
       IntX.lostcommmsg = Languages.GetWord("LostCommMsg")
@@ -424,9 +426,13 @@ Partial Public Class RentaDex_Browser
 
           If MsgBox(Languages.GetWord("filedelask") & delf & Languages.GetWord("filedelasksure"), MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.Yes Then
             Dim fso As New Scripting.FileSystemObject
-            ' DeleteFolder removes the folder and everything in it, so a level-0 node deletes a
-            ' whole branch of the archive. The tree is then rebuilt from disk.
-            fso.DeleteFolder(AexpPath & "\" & delf)
+            ' A file node deletes its .xlc. DeleteFolder removes the folder and everything in it,
+            ' so a level-0 node deletes a whole branch of the archive. The tree is then rebuilt.
+            If System.IO.File.Exists(AexpPath & "\" & delf & ".xlc") Then
+              System.IO.File.Delete(AexpPath & "\" & delf & ".xlc")
+            Else
+              fso.DeleteFolder(AexpPath & "\" & delf)
+            End If
             ArchivesExplorer.Nodes.Clear()
             AEXPBuildXLC()
           End If

@@ -147,15 +147,15 @@ Partial Public Class RentaDex_InjCurveEditor
 
     End Sub
 
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Call RentaDex_Browser.switchfeed()
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         If Button8.Enabled Then NewSample2()
     End Sub
 
-    Private Sub Button9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         POINTGRID.Rows.Clear()
     End Sub
 
@@ -267,12 +267,12 @@ Partial Public Class RentaDex_InjCurveEditor
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Me.Close()
     End Sub
 
 
-    Private Sub SCOMP_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub SCOMP_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles SCOMP.Scroll
         MapConstrVar()
     End Sub
 
@@ -280,7 +280,7 @@ Partial Public Class RentaDex_InjCurveEditor
 
     End Sub
 
-    Private Sub TCOMP_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TCOMP_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TCOMP.MouseWheel
         Try
             ' One wheel notch is a Delta of 120, so each notch moves the bar by 1; past the limits
             ' the assignment throws and the Catch leaves the bar where it was.
@@ -296,18 +296,18 @@ Partial Public Class RentaDex_InjCurveEditor
 
     End Sub
 
-    Private Sub S0_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub S0_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles S0.Scroll
         ' The direction is decided against seg_0, not against the bar's previous value.
         If S0.Value > seg_0 Then ScrollUp() Else ScrollDo()
         MapConstrVar()
     End Sub
 
 
-    Private Sub ST0_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
+    Private Sub ST0_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles ST0.Scroll
         MapConstrVar()
     End Sub
 
-    Private Sub TT0_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub TT0_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TT0.MouseWheel
         Try
             ST0.Value = ST0.Value + (e.Delta / 120)
             ' The direction is decided against trim_0.
@@ -329,7 +329,7 @@ Partial Public Class RentaDex_InjCurveEditor
 
     End Sub
 
-    Private Sub T0_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub T0_MouseWheel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles T0.MouseWheel
         Try
             S0.Value = S0.Value + (e.Delta / 120)
             If S0.Value > seg_0 Then ScrollUp() Else ScrollDo()

@@ -20,6 +20,8 @@ Partial Public Class RentaDex_Setwin
         PictureBox1.Visible = True
         Label102.Visible = True
         FrameAppSetup.Visible = False
+        ' The sensor page's setup view (Button13) disables the grid the table pages share.
+        TabGrid.Enabled = True
         ' leggi_impostazioni hides these for an XLC source; a later ECU page shows them again.
         Button1.Visible = True
         Button2.Visible = True

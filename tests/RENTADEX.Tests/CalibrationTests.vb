@@ -56,7 +56,10 @@ Public Class CalibrationTests
         End Try
     End Sub
 
-    ''' <summary>A CSV the real-time monitor exports, opened and played, drives TON, TOFF and MAP.</summary>
+    ''' <summary>
+    ''' A CSV the real-time monitor exports, opened and played, drives TON, TOFF and MAP; stopped, the
+    ''' sliders do.
+    ''' </summary>
     <Fact>
     Public Sub ReplayedCsvRowReachesTheUnit()
         Dim csv As String = Path.Combine(Ambiente.Cartella, "replay.csv")
@@ -71,6 +74,11 @@ Public Class CalibrationTests
             p.Button3.PerformClick()
             ' TON 4,5 ms; TOFF 1200000 / 3000 rpm / 4 channels = 100 (high byte sent one up); MAP 0,6 bar.
             Assert.True(Attendi(Function() Leggi(3, 89, 4).SequenceEqual(New Byte() {45, 100, 1, 205}), 30))
+            ' Stopped, the rpm slider writes its own rpm: 2000 gives TOFF 150 (high byte 0 sent as 1).
+            p.Button3.PerformClick()
+            p.TrackBar1.Value = 10
+            p.TrackBar1.Value = 20
+            Assert.True(Attendi(Function() Leggi(3, 90, 2).SequenceEqual(New Byte() {150, 1}), 30))
         Finally
             p.Timer1.Enabled = False
             p.Timer2.Enabled = False

@@ -22,7 +22,8 @@ Public Class LanguageTests
 
     ''' <summary>
     ''' Choosing a dictionary in the main window's list re-texts the main window, the other windows
-    ''' (here the real-time monitor and its settings window) and the status words.
+    ''' (here the real-time monitor and its settings window) and the status words; the unit is polled
+    ''' again (Idle), whatever mode the re-texted settings window left.
     ''' </summary>
     <Fact>
     Public Sub ChoosingALanguageReTextsTheWindowsAndStatusWords()
@@ -36,12 +37,14 @@ Public Class LanguageTests
             finestra.Show()
             Assert.True(Attendi(Function() finestra.ComboBox1.Items.Contains("Prova"), 30))
 
+            Unita.modalita = "RealTimeX"
             finestra.ComboBox1.SelectedItem = "Prova"
 
             Assert.Equal("Manuali di prova", finestra.Label15.Text)
             Assert.Equal("Acceso/spento", Global.RENTADEX.My.MyProject.Forms.RentaDex_RTMonitor.CheckBox10.Text)
             Assert.Equal("Al minimo", finestra.settaggio.TabPage4.Text)
             Assert.Equal("Metano", Variabili_applicazione.Wgas)
+            Assert.Equal("Idle", Unita.modalita)
         Finally
             finestra.ComboBox1.SelectedItem = "Italiano"
             finestra.Close()

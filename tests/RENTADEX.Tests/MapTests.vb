@@ -148,4 +148,32 @@ Public Class MapTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The injection curve editor: Sample adds a row of live values and Clear empties the list; the
+    ''' point-0, trim-0 and Complemento bars each rebuild the map it writes to bank 5; its button
+    ''' closes it.
+    ''' </summary>
+    <Fact>
+    Public Sub CurveEditorSamplesAndItsBarsRewriteTheMap()
+        Dim f As New RentaDex_InjCurveEditor
+        Try
+            f.Show()
+            Solleva(f.Button8, "Click", EventArgs.Empty)
+            Solleva(f.Button8, "Click", EventArgs.Empty)
+            Assert.Equal(2, f.POINTGRID.RowCount)
+            Solleva(f.Button9, "Click", EventArgs.Empty)
+            Assert.Equal(0, f.POINTGRID.RowCount)
+            For Each barra As HScrollBar In {f.S0, f.ST0, f.SCOMP}
+                Dim prima As Byte() = Leggi(5, 0, 251)
+                barra.Value += 10
+                Solleva(barra, "Scroll", New ScrollEventArgs(ScrollEventType.SmallIncrement, barra.Value))
+                Assert.True(Attendi(Function() Not Leggi(5, 0, 251).SequenceEqual(prima), 30), barra.Name)
+            Next
+            Solleva(f.Button4, "Click", EventArgs.Empty)
+            Assert.False(f.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

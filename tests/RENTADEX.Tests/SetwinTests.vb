@@ -57,7 +57,7 @@ Public Class SetwinTests
     <InlineData("ecuparam", "TextBox3", 51, 48, 90, "ZENCH", "QA", 81)>
     <InlineData("datinstall", "TextBox8", 51, 128, 88, "XB123", "MI456", 77)>
     <InlineData("comm", "ComboF1", 48, 8, 31, "3", "1,5", 16)>
-    <InlineData("livello", "Sliv1", 48, 90, 3, "0,78", "1,5", 5)>
+    <InlineData("livello", "Sliv1", 48, 90, 1, "0,49", "1,5", 5)>
     <InlineData("ginj", "rmx", 48, 4, 60, "6", "5,5", 55)>
     <InlineData("acustico", "ComboBox28", 48, 58, 5, "0,5", "0,8", 8)>
     <InlineData("canalizz", "XPTRES", 48, 74, 25, "2,5", "3", 30)>
@@ -92,6 +92,29 @@ Public Class SetwinTests
         Assert.Equal(pulsante <> "Button7" And pulsante <> "Cancel", w.Visible)
     End Sub
 
+    ''' <summary>
+    ''' OK with nothing edited leaves the unit's settings as they were (the acoustic page with every
+    ''' event ticked, so that each tone list is read back).
+    ''' </summary>
+    <Theory>
+    <InlineData("comm", 0, 256)>
+    <InlineData("livello", 0, 256)>
+    <InlineData("acustico", 63, 7)>
+    Public Sub PaginaConfermataSenzaModificheLasciaIValori(ByVal pagina As String, ByVal indirizzo As Integer, ByVal n As Integer)
+        Dim w = Apri(pagina)
+        Dim prima As Byte() = Leggi(48, indirizzo, n)
+        If pagina = "acustico" Then Array.ForEach({w.CheckBox1, w.CheckBox2, w.CheckBox3, w.CheckBox4, w.CheckBox5, w.CheckBox6, w.CheckBox7}, Sub(c) c.Checked = True)
+        Premi(w.Button7)
+        Assert.Equal(prima, Leggi(48, indirizzo, n))
+    End Sub
+
+    ''' <summary>A table page opened after the sensor page was left in its setup view takes edits.</summary>
+    <Fact>
+    Public Sub TabellaDopoLaVistaImpostazioniSensori()
+        Premi(Apri("sens").Button13)
+        Assert.True(Apri("CPG").TabGrid.Enabled)
+    End Sub
+
     <Fact>
     Public Sub DiagnosiElencaICodici()
         Scrivi(0, 252, 96)
@@ -123,6 +146,21 @@ Public Class SetwinTests
         Campo(w, nome).Text = "1"
         Scegli(w.OpenFile, file)
         Assert.Equal(valore, Campo(w, nome).Text)
+    End Sub
+
+    ''' <summary>
+    ''' A level of 2,75 V, whose high byte is a line feed, cuts the second line of the .dls: the
+    ''' levels come back from the first line, one step each.
+    ''' </summary>
+    <Fact>
+    Public Sub FileDlsConRigaTroncata()
+        Dim w = Apri("livello")
+        w.Sliv2.Text = "2,75"
+        Variabili_applicazione.filetype = "Lev"
+        Scegli(w.SaveFile, "troncato.dls")
+        w.Sliv2.Text = "1"
+        Scegli(w.OpenFile, "troncato.dls")
+        Assert.InRange(CDbl(w.Sliv2.Text), 2.6, 2.9)
     End Sub
 
     ''' <summary>
@@ -201,6 +239,7 @@ Public Class SetwinTests
         Dim fileIni As String = Path.Combine(My.Application.Info.DirectoryPath, "RENTADEX.ini")
         Dim prima As Byte() = If(File.Exists(fileIni), File.ReadAllBytes(fileIni), Nothing)
         Dim giri As Integer = Variabili_applicazione.AcquisizBenzMinRpmMin
+        Dim tempo As Integer = Variabili_applicazione.AcquisizBenzMinTempoMin
         Try
             Variabili_applicazione.ModType = "FULL"
             Variabili_applicazione.MatrixIntFlag = True
@@ -213,13 +252,16 @@ Public Class SetwinTests
             Assert.Equal({"EASY", "False"}, {Variabili_applicazione.ModType, CStr(Variabili_applicazione.MatrixIntFlag)})
 
             w.TextBox14.Text = "650"
+            w.TextBox19.Text = "6,8"
             Premi(w.Button7)
             Variabili_applicazione.AcquisizBenzMinRpmMin = 0
             INI.INIOpen()
             Assert.Equal(650, Variabili_applicazione.AcquisizBenzMinRpmMin)
+            Assert.Equal(68, Variabili_applicazione.AcquisizBenzMinTempoMin)
             Assert.Equal("650", Apri("AppSetup").TextBox14.Text)
         Finally
             Variabili_applicazione.AcquisizBenzMinRpmMin = giri
+            Variabili_applicazione.AcquisizBenzMinTempoMin = tempo
             If prima Is Nothing Then File.Delete(fileIni) Else File.WriteAllBytes(fileIni, prima)
         End Try
     End Sub

@@ -64,6 +64,16 @@ Public Class XlcTests
         Assert.True(XLC.Flag_Calibratura And XLC.Flag_Int_Press_Gas And Variabili_applicazione.XLCVERSION)
     End Sub
 
+    ''' <summary>A text file that is no configuration loads none of its sections.</summary>
+    <Fact>
+    Public Sub TextFileOpensNoSection()
+        Dim percorso As String = Path.Combine(Cartella("testo"), "Testo.xlc")
+        File.WriteAllLines(percorso, {"Una", "nota", "di", "testo", "qualunque"})
+        XLC.ApriConfig(percorso)
+        Assert.Equal({False, False, False, False, False, False}, {XLC.Flag_Commutatore, XLC.Flag_Indicatore, XLC.Flag_Riduttore,
+                     XLC.Flag_Segnalatore_acustico, XLC.Flag_Iniettore_gas, XLC.Flag_Canalizzatore})
+    End Sub
+
     ''' <summary>
     ''' Opening a file shows the rows P1-P15, the injector row names the library file with the same
     ''' values, and the title carries the file's ECU type, not the one before it.
@@ -102,7 +112,8 @@ Public Class XlcTests
 
     ''' <summary>
     ''' Brand folders are the roots; a brand lists its models and "model\file" entries, a model its
-    ''' versions; deleting a selected version folder removes it from disk and from the tree.
+    ''' versions; deleting a selected version folder removes it from disk and from the tree, deleting
+    ''' a file entry removes that file only.
     ''' </summary>
     <Fact>
     Public Sub ArchiveTreeShowsTheFoldersAndDeletesOne()
@@ -112,27 +123,36 @@ Public Class XlcTests
         Directory.CreateDirectory(Path.Combine(archivio, "FIAT", "PANDA"))
         Directory.CreateDirectory(Path.Combine(archivio, "LANCIA"))
         File.WriteAllText(Path.Combine(archivio, "FIAT", "PUNTO", "AB123CD.xlc"), "")
+        File.WriteAllText(Path.Combine(archivio, "FIAT", "PUNTO", "EF789GH.xlc"), "")
         File.WriteAllText(Path.Combine(archivio, "FIAT", "PUNTO", "1.2", "CD456EF.xlc"), "")
         AexpPath = archivio
         AexpMod = "ByBrand"
         Dim albero As TreeView = Browser.ArchivesExplorer
+        Dim elimina = Sub(nodo As TreeNode)
+                          albero.SelectedNode = nodo
+                          Using risposta As New Timer With {.Interval = 200, .Enabled = True}
+                              AddHandler risposta.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
+                              Browser.DelConfFile()
+                          End Using
+                      End Sub
         Try
             Browser.AEXPBuildXLC()
             Assert.Equal({"FIAT", "LANCIA"}, albero.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             Dim fiat As TreeNode = albero.Nodes(0)
-            Assert.Equal({"PANDA", "PUNTO", "PUNTO\AB123CD"}, fiat.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+            Assert.Equal({"PANDA", "PUNTO", "PUNTO\AB123CD", "PUNTO\EF789GH"}, fiat.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             Assert.Equal(0, fiat.Nodes(0).Nodes.Count)
             fiat.Nodes(1).Expand()
             Assert.Equal({"1.2", "1.2\CD456EF"}, fiat.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
 
-            albero.SelectedNode = fiat.Nodes(1).Nodes(0)
-            Using risposta As New Timer With {.Interval = 200, .Enabled = True}
-                AddHandler risposta.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
-                Browser.DelConfFile()
-            End Using
+            elimina(fiat.Nodes(1).Nodes(0))
             Assert.False(Directory.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "1.2")))
             Assert.True(File.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "AB123CD.xlc")))
             Assert.Equal(2, albero.Nodes.Count)
+
+            elimina(albero.Nodes(0).Nodes(2))
+            Assert.False(File.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "AB123CD.xlc")))
+            Assert.True(File.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "EF789GH.xlc")))
+            Assert.Equal({"PANDA", "PUNTO", "PUNTO\EF789GH"}, albero.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
         Finally
             AexpPath = prima
         End Try
