@@ -426,9 +426,10 @@ Partial Public Class RentaDex_Browser
 
           If MsgBox(Languages.GetWord("filedelask") & delf & Languages.GetWord("filedelasksure"), MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.Yes Then
             Dim fso As New Scripting.FileSystemObject
-            ' A file node deletes its .xlc. DeleteFolder removes the folder and everything in it,
-            ' so a level-0 node deletes a whole branch of the archive. The tree is then rebuilt.
-            If System.IO.File.Exists(AexpPath & "\" & delf & ".xlc") Then
+            ' A file node (image 5, its text "folder\file") deletes its .xlc. DeleteFolder removes the
+            ' folder and everything in it, so a level-0 node deletes a whole branch of the archive.
+            ' The tree is then rebuilt.
+            If ArchivesExplorer.SelectedNode.ImageIndex = 5 And InStr(ArchivesExplorer.SelectedNode.Text, "\") > 0 Then
               System.IO.File.Delete(AexpPath & "\" & delf & ".xlc")
             Else
               fso.DeleteFolder(AexpPath & "\" & delf)

@@ -113,7 +113,7 @@ Public Class XlcTests
     ''' <summary>
     ''' Brand folders are the roots; a brand lists its models and "model\file" entries, a model its
     ''' versions; deleting a selected version folder removes it from disk and from the tree, deleting
-    ''' a file entry removes that file only.
+    ''' a file entry removes that file only, and a folder named as a file beside it the folder only.
     ''' </summary>
     <Fact>
     Public Sub ArchiveTreeShowsTheFoldersAndDeletesOne()
@@ -122,6 +122,7 @@ Public Class XlcTests
         Directory.CreateDirectory(Path.Combine(archivio, "FIAT", "PUNTO", "1.2"))
         Directory.CreateDirectory(Path.Combine(archivio, "FIAT", "PANDA"))
         Directory.CreateDirectory(Path.Combine(archivio, "LANCIA"))
+        Directory.CreateDirectory(Path.Combine(archivio, "FIAT", "PUNTO", "EF789GH"))
         File.WriteAllText(Path.Combine(archivio, "FIAT", "PUNTO", "AB123CD.xlc"), "")
         File.WriteAllText(Path.Combine(archivio, "FIAT", "PUNTO", "EF789GH.xlc"), "")
         File.WriteAllText(Path.Combine(archivio, "FIAT", "PUNTO", "1.2", "CD456EF.xlc"), "")
@@ -142,8 +143,13 @@ Public Class XlcTests
             Assert.Equal({"PANDA", "PUNTO", "PUNTO\AB123CD", "PUNTO\EF789GH"}, fiat.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
             Assert.Equal(0, fiat.Nodes(0).Nodes.Count)
             fiat.Nodes(1).Expand()
-            Assert.Equal({"1.2", "1.2\CD456EF"}, fiat.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+            Assert.Equal({"1.2", "1.2\CD456EF", "EF789GH"}, fiat.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
 
+            elimina(fiat.Nodes(1).Nodes(2))
+            Assert.False(Directory.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "EF789GH")))
+            Assert.True(File.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "EF789GH.xlc")))
+            fiat = albero.Nodes(0)
+            fiat.Nodes(1).Expand()
             elimina(fiat.Nodes(1).Nodes(0))
             Assert.False(Directory.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "1.2")))
             Assert.True(File.Exists(Path.Combine(archivio, "FIAT", "PUNTO", "AB123CD.xlc")))
