@@ -63,15 +63,27 @@ namespace SysaVo.ChartFX.Designer
 
 					IExternalEditor pExtEditor = AsExternalEditor(pEditor);
 
-					if (pExtEditor == null) return base.EditValue(context, provider, value);
+					if (pExtEditor == null)
+					{
+						pEditor.Dispose();
+						return base.EditValue(context, provider, value);
+					}
 
 					pExtEditor.Init(context, m_EditorService, value);
 					pEditor.Height = 80;
 					pEditor.Visible = true;
 					// This blocks until the drop-down closes, and only then is the chosen value
 					// read.
-					m_EditorService.DropDownControl(pEditor);
-					object varOut = pExtEditor.GetCurrentValue(context, value);
+					object varOut;
+					try
+					{
+						m_EditorService.DropDownControl(pEditor);
+						varOut = pExtEditor.GetCurrentValue(context, value);
+					}
+					finally
+					{
+						pEditor.Dispose();
+					}
 
 					// These editors return null to keep the original value, or an "assembly,type"
 					// string that is instantiated in the current domain. For "A,B", A is the
