@@ -52,7 +52,7 @@ namespace SysaVo.ChartFX.Designer
 			{
 				// A zero member is skipped when a group is active, but i still advances so names
 				// stay aligned with enumValues.
-				if ((editState & EditState.HasGroup) != 0 && groupFlags == 0 && val == 0)
+				if ((editState & EditState.HasGroup) != 0 && groupFlags != 0 && val == 0)
 				{
 					i++;
 					continue;
