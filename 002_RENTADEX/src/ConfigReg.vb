@@ -86,7 +86,7 @@ Module ConfigReg
     Public Const FORMAT_MESSAGE_IGNORE_INSERTS As Short = &H200S
     Public Const FORMAT_MESSAGE_MAX_WIDTH_MASK As Short = &HFFS
 
-    Private Const KEY_ALL_ACCESS As Boolean = True
+    Private Const KEY_ALL_ACCESS As Integer = ((STANDARD_RIGHTS_ALL Or KEY_QUERY_VALUE Or KEY_SET_VALUE Or KEY_CREATE_SUB_KEY Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY Or KEY_CREATE_LINK) And (Not SYNCHRONIZE))
     Public Const STANDARD_RIGHTS_ALL As Integer = &H1F0000
     Public Const STANDARD_RIGHTS_EXECUTE As Integer = (&H20000)
     Public Const STANDARD_RIGHTS_READ As Integer = (&H20000)
@@ -145,7 +145,7 @@ Module ConfigReg
     End Function
 
     Sub AddDirSep(ByRef strPathName As String)
-        Dim gstrSep As Object
+        Dim gstrSep As Object = "\"
 
         If Right(RTrim(strPathName), Len(gstrSep)) <> gstrSep Then
             strPathName = RTrim(strPathName) & gstrSep
@@ -210,11 +210,13 @@ Module ConfigReg
             retval = RegQueryValueExStr(lphKey, Sitem, 0, dwtype, strBuf, lpcbdata)
             If retval Then
                 If scelta = 0 Then                            ' do nothing
+                    RegCloseKey(lphKey)
                     PrendiStrRegistro = ""
                     Exit Function
                 End If
-                If scelta = 1 Then ApiRaiseIf(retval)                     '     ricava il testo dell'errore
+                If scelta = 1 Then RegCloseKey(lphKey) : ApiRaiseIf(retval)                     '     ricava il testo dell'errore
                 If scelta = 2 Then                           ' messaggio di warning
+                    RegCloseKey(lphKey)
                     Reply = MsgBox("Non è possibile leggere la chiave " & Sitem, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Attenzione")
                     PrendiStrRegistro = ""
                     Exit Function
@@ -257,8 +259,10 @@ Module ConfigReg
         Dim lpFile As FILETIME, lpBytesTolock As LARGE_INTEGER, lpBytesToCopy As LARGE_INTEGER
 
         retval = RegOpenKeyEx(hkey, sKey, 0, KEY_ALL_ACCESS, lphKey)
+        lpcbdata = 256
         strBuf = New String(Chr(0), lpcbdata)
         retval = RegEnumKeyEx(lphKey, 0, strBuf, lpcbdata, lpended, lpBuffer, 0, lpFile)
+        RegCloseKey(lphKey)
 
         If retval <> 0 Then
             Reply = RegDeleteKey(hkey, sKey)
@@ -310,6 +314,7 @@ Module ConfigReg
 
         While retval = 0
 
+            lplen = 256
             strBuf = New String(Chr(0), lplen)
 
             retval = RegEnumKeyEx(lphsubkey, index, strBuf, lplen, 0, lpendsubkey, 0, lpFiletime)
@@ -350,6 +355,7 @@ Module ConfigReg
 
         leng = Len(oldstr)
         p = InStr(oldstr, Chr(0)) - 1
+        If p < 0 Then p = leng
         Puliscistringa = Left(oldstr, p)
 
 
@@ -364,21 +370,22 @@ Module ConfigReg
         Dim lpendkey As Object, endkey As Object
 
         retval = CercaKeyMadre(scelta, skeymadre, hroot)
+        If retval <> -1 Then RegCloseKey(retval)
 
 
-        retval = RegOpenKeyEx(hroot, skeymadre, 0, KEY_QUERY_VALUE, lpkey)
+        retval = RegOpenKeyEx(hroot, skeymadre, 0, KEY_QUERY_VALUE Or KEY_SET_VALUE, lpkey)
 
         retval = RegQueryValueEx(lpkey, Sitem, item, dwtype, finalValue, lpcbdata)
 
         'adesso so la lunghezza dello stringone
-
-        RegCloseKey(lpkey)
 
         retval = RegDeleteValue(lpkey, Sitem)
         If lpcbdata Then
             strBuf = New String(Chr(0), lpcbdata - 1)
             retval = RegQueryValueExStr(lpkey, Sitem, 0, dwtype, strBuf, lpcbdata)
         End If
+
+        RegCloseKey(lpkey)
 
         If retval = 0 Then           ' si è verificato un errore nella routine!!
             If scelta = 0 Then                      ' Do nothing
