@@ -30,6 +30,9 @@ Module Crypto
             End If
             ApriScriptFile = retval
         Catch
+            Throw
+        Finally
+            If strmRead IsNot Nothing Then strmRead.Close()
         End Try
 
     End Function
@@ -83,7 +86,7 @@ Module Crypto
 
             DES.Key = MD5Hash(key)
             DES.Mode = CipherMode.ECB
-            Dim Buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(stringToEncrypt)
+            Dim Buffer As Byte() = Encoding.UTF8.GetBytes(stringToEncrypt)
             Return Convert.ToBase64String(DES.CreateEncryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
 
         End Function
@@ -94,7 +97,7 @@ Module Crypto
                 DES.Key = MD5Hash(key)
                 DES.Mode = CipherMode.ECB
                 Dim Buffer As Byte() = Convert.FromBase64String(encryptedString)
-                Return ASCIIEncoding.ASCII.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
+                Return Encoding.UTF8.GetString(DES.CreateDecryptor().TransformFinalBlock(Buffer, 0, Buffer.Length))
 
             Catch ex As Exception
 
