@@ -94,9 +94,9 @@ Partial Public Class TestPanel
         Select Case IntX.ECU.ECU_type.valore
             Case 0
                 IntX.ECU.tens_livello.nbyte = 2
-                ' The coefficient is a string with a comma decimal separator. The multiplication
-                ' below converts it using the current culture.
-                IntX.ECU.tens_livello.coeff = "0,001"
+                ' The coefficient is given as a number, so its value does not depend on the
+                ' decimal separator of the current culture.
+                IntX.ECU.tens_livello.coeff = 0.001
             Case Else
 
         End Select
