@@ -62,8 +62,8 @@ Partial Public Class I6PCS_Acquisizione
                     monitortempi.CloseData(COD.IniValues)
                 End If
             Else
-                ' The gas minimum is compared with IntegratoreGas2 added to the sample; the gas
-                ' maximum below uses the raw sample.
+                ' The gas minimum and the gas maximum below are both compared with
+                ' IntegratoreGas2 added to the sample.
                 If (IntX.iniettore_benzina.iniezione_campionata.valore + IntegratoreGas2) < tmingas Then
                     tmingas = IntX.iniettore_benzina.iniezione_campionata.valore + IntegratoreGas2
                     monitortempi.OpenData(COD.Values, 0, 0)
@@ -73,8 +73,8 @@ Partial Public Class I6PCS_Acquisizione
                     monitortempi.CloseData(COD.Values)
                     monitortempi.CloseData(COD.IniValues)
                 End If
-                If IntX.iniettore_benzina.iniezione_campionata.valore > tmaxgas Then
-                    tmaxgas = IntX.iniettore_benzina.iniezione_campionata.valore
+                If (IntX.iniettore_benzina.iniezione_campionata.valore + IntegratoreGas2) > tmaxgas Then
+                    tmaxgas = IntX.iniettore_benzina.iniezione_campionata.valore + IntegratoreGas2
                     monitortempi.OpenData(COD.Values, 0, 0)
                     monitortempi.OpenData(COD.IniValues, 0, 0)
                     monitortempi.IniValue(1, 0) = tmingas
@@ -447,7 +447,6 @@ Partial Public Class I6PCS_Acquisizione
         ls3.ForeColor = Color.Gray
         ls7.ForeColor = Color.Gray
         ls8.ForeColor = Color.Gray
-        Dim NormFont As New Font(ls1.Font, FontStyle.Regular)
     End Sub
 
     Private Sub InizializzaLabel()
