@@ -139,7 +139,6 @@ Partial Public Class I6PCS_Acquisizione
         Dim rpmm As Integer
         Dim N_campionamenti As Short
         N_campionamenti = 50
-        Dim Rfont As New Font(ls1.Font, FontStyle.Regular)
         Dim bfont As New Font(ls1.Font, FontStyle.Bold)
         Label4.Visible = False
         Lsnow.Text = Languages.GetWord("PetScan") & " - " & Languages.GetWord("1Prepare")
@@ -155,7 +154,8 @@ Partial Public Class I6PCS_Acquisizione
         ResettaColoriLabel()
         resettacelle()
 
-        ls1.ForeColor = Color.Red : ls1.Font = bfont
+        ls1.ForeColor = Color.Red
+        If ls1.Font.Bold Then bfont.Dispose() Else ls1.Font = bfont
 
 
         ' "/" is floating division. At counter 10 of 50 this gives 100/(50/10) = 20%. At counter 0
@@ -294,7 +294,7 @@ Partial Public Class I6PCS_Acquisizione
         messaggio.Text = Languages.GetWord("CalibMinMsg")
         resettacelle()
         ls2.ForeColor = Color.Red
-        ls2.Font = bfont
+        If ls2.Font.Bold Then bfont.Dispose() Else ls2.Font = bfont
         LC1.Text = "RPM      : " & CStr(rpm)
         LC2.Text = "Map        : " & Format(IntX.pressione.map_campionato.valore / 100, "0.00") & " bar"
         LC3.Text = "Inj.Time : " & Format(IntX.iniettore_benzina.iniezione_campionata.valore / 10, "0.0") & " ms"
@@ -394,7 +394,7 @@ Partial Public Class I6PCS_Acquisizione
         Lsnow.Text = Languages.GetWord("CalibPetrolScan") & " - " & Languages.GetWord("CalibOutMin")
         resettacelle()
         ls3.ForeColor = Color.Red
-        ls3.Font = bfont
+        If ls3.Font.Bold Then bfont.Dispose() Else ls3.Font = bfont
         LC1.Text = "RPM      : " & CStr(rpm)
         LC2.Text = "Map        : " & Format(IntX.pressione.map_campionato.valore / 100, "0.00") & " bar"
         LC3.Text = "Inj.Time : " & Format(IntX.iniettore_benzina.iniezione_campionata.valore / 10, "0.0") & " ms"
@@ -420,7 +420,7 @@ Partial Public Class I6PCS_Acquisizione
                 ' window does not.
                 If ContPartScanReg < Variabili_applicazione.RegStab Then
                     ContPartScanReg = ContPartScanReg + 1
-                    messaggio.Text = messaggio.Text & Languages.GetWord("CalibStabWait") & CStr(30 - ContPartScanReg) & ")"
+                    messaggio.Text = messaggio.Text & Languages.GetWord("CalibStabWait") & CStr(Variabili_applicazione.RegStab - ContPartScanReg) & ")"
                 Else
                     ArrayMap(ContatoreScansioni) = IntX.pressione.map_campionato.valore
                     ArrayTInj(ContatoreScansioni) = IntX.iniettore_benzina.iniezione_campionata.valore
@@ -431,7 +431,7 @@ Partial Public Class I6PCS_Acquisizione
                     aa = 0
                     contatore1 = 0
 
-                    For ii = 0 To ContatoreScansioni
+                    For ii = 0 To ContatoreScansioni - 1
 
                         ' Zero entries are skipped, so only positive readings count toward the
                         ' average and toward aa.
@@ -447,7 +447,7 @@ Partial Public Class I6PCS_Acquisizione
                     If contatore > 0 And aa > 0 Then MediaMap = contatore / aa
                     contatore = 0
 
-                    For ii = 0 To ContatoreScansioni
+                    For ii = 0 To ContatoreScansioni - 1
 
                         If ArrayTInj(ii) > 0 Then
                             contatore = contatore + ArrayTInj(ii)
