@@ -39,7 +39,11 @@ Partial Public Class I6PCS_Acquisizione
         rpmmet.Scale.Thresholds(1).Value = rrotminreg / 100
         rpmmet.Scale.Thresholds(2).Value = rrotmaxreg / 100
         ls7.ForeColor = Color.Red
-        ls7.Font = font1
+        If ls7.Font.Equals(font1) Then
+            font1.Dispose()
+        Else
+            ls7.Font = font1
+        End If
         ' Example: with CalGasRegNScanCorr 50 and a counter of 10, this gives 100 / 5 = 20%. At
         ' the final pass it reaches 100%.
         eseguito.Text = Int(100 / (CalGasRegNScanCorr / ContatoreScansioni)) & "%"
