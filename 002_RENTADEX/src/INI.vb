@@ -18,7 +18,7 @@ Module INI
         tr.WriteLine(VarApp.nome_applicazione + " - Ini file")
         tr.WriteLine(StrFile)
         tr.WriteLine(Format(Now, "dd/MM/yyyy"))
-        tr.WriteLine(Format(Now, "hh:mm:ss"))
+        tr.WriteLine(Format(Now, "HH:mm:ss"))
         tr.WriteLine(LangFile)
         tr.WriteLine(StartupAutoConnection)
         tr.WriteLine(AcquisizBenzMinRpmMin)
