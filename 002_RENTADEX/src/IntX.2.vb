@@ -66,12 +66,12 @@ Partial Public Class IntX
                         If si.nbyte <> 2 And si.nbyte <> 1 Then
 
                             If si.valore > 65535 Then
-                                gas = Int(si.valore / 65535)
+                                gas = Int(si.valore / 65536)
                             Else
                                 gas = 0
                             End If
 
-                            si.valore = si.valore - gas * 65535
+                            si.valore = si.valore - gas * 65536
                             TXBuff = TXBuff & readbackedo & Chr(ind + (NF * 2)) & Chr(gas)
                             ByteInviati = ByteInviati + 1
 
@@ -79,12 +79,12 @@ Partial Public Class IntX
 
                         If si.nbyte <> 1 Then
                             If si.valore > 255 Then
-                                gas = Int(si.valore / 255)
+                                gas = Int(si.valore / 256)
                             Else
                                 gas = 0
                             End If
 
-                            si.valore = si.valore - gas * 255
+                            si.valore = si.valore - gas * 256
                             TXBuff = TXBuff & readbackedo & Chr(ind + (NF * 1)) & Chr(gas)
                             ByteInviati = ByteInviati + 1
                         End If
@@ -151,7 +151,7 @@ Partial Public Class IntX
                 If address + cont < 256 Then
                     TXBuff = TXBuff & Chr(STF) & Chr(si.banco + 128) & Chr(address + cont) & Chr(Targert_array(cont))
                 Else
-                    TXBuff = TXBuff & Chr(STF) & Chr(si.banco + Int(cont / 255) + 128) & Chr(address + (cont - Int(cont / 255) * 255)) & Chr(Targert_array(cont))
+                    TXBuff = TXBuff & Chr(STF) & Chr(si.banco + Int((address + cont) / 256) + 128) & Chr(address + cont - Int((address + cont) / 256) * 256) & Chr(Targert_array(cont))
                 End If
             Next
             ByteInviati = limite + 1
@@ -197,7 +197,7 @@ Partial Public Class IntX
                     TXBuff = TXBuff & Chr(STF) & Chr(si.banco) & Chr(address + cont)
                 Else
                     Try
-                        TXBuff = TXBuff & Chr(STF) & Chr(si.banco + Int(cont / 256)) & Chr(address + cont - Int(cont / 256) * 256)
+                        TXBuff = TXBuff & Chr(STF) & Chr(si.banco + Int((address + cont) / 256)) & Chr(address + cont - Int((address + cont) / 256) * 256)
 
                     Catch
                     End Try
@@ -261,7 +261,7 @@ Partial Public Class IntX
 
 
     Public Sub AzzeraListaSegnali()
-        Array.Clear(ListaSegnali, 1, NumeroSegnali)
+        Array.Clear(ListaSegnali, 0, NumeroSegnali)
         NumeroSegnali = 0
         TXBuff = ""
     End Sub
