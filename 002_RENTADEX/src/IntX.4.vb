@@ -304,7 +304,7 @@ Partial Public Class IntX
                 load_sign(ECU.versione, &H50, &H0, "Versione")
                 ' In this branch gas pressure and theoretical pressure stay on page &H0 at their
                 ' generic addresses. These calls are still made after the generic ones above.
-                load_sign(pressione.gas, &H0, &HC4, "Pressione Gas", "Bar", "0,01", 0, 1, 1, Color.Yellow)
+                load_sign(pressione.gas, &H0, &HC4, "Pressione Gas", "Bar", "0,01", 0, 250, 1, Color.Yellow)
                 load_sign(riduttore.PressTeorica, &H0, &HF7, "Press Teorica", "°C", "0,01", 0, 255, 1, Color.Pink)
                 load_sign(pressione.sensoregasH, &H58, &H0, "Sensore Gas H", "°C", "1", 0, 255, 1, Color.Red)
                 load_sign(iniettore_benzina.mappa_base_pgm, &H70, &H35, "Mappa apertura gas", "ms", "0,1", 0, 250, Color.Transparent)
