@@ -16,6 +16,7 @@ Partial Public Class IntX
         ' + &H10 + 1 = &H91.
         UserOption = 0
         If commutatore.SuppAcustico = True Then UserOption = UserOption + &H80
+        If commutatore.SuppPolit = True Then UserOption = UserOption + &H40
         If commutatore.TestTempCommutaz = True Then UserOption = UserOption + &H20
         If commutatore.TestTempCongelamento = True Then UserOption = UserOption + &H10
         If commutatore.TestPressCommutazAcc = True Then UserOption = UserOption + 8

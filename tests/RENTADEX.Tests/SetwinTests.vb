@@ -148,6 +148,16 @@ Public Class SetwinTests
         Assert.Equal(valore, Campo(w, nome).Text)
     End Sub
 
+    ''' <summary>Writing the level page keeps the unit's user options, the polytone bit (&amp;H40) too.</summary>
+    <Fact>
+    Public Sub LivelloScrittoTieneLeOpzioni()
+        Scrivi(48, 7, &H40)
+        Dim w = Apri("livello")
+        Premi(w.Button2)
+        Premi(w.Button1)
+        Assert.Equal(CByte(&H40), Leggi(48, 7)(0))
+    End Sub
+
     ''' <summary>
     ''' A level of 2,75 V, whose high byte is a line feed, cuts the second line of the .dls: the
     ''' levels come back from the first line, one step each.
