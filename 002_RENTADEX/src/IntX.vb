@@ -463,15 +463,18 @@ Partial Public Class IntX
                             Next I
 
                         Else
+                            Success = False
                             ByteInviati = 0
                             TXBuff = ""
                         End If
                     Else
+                        Success = False
                         ByteInviati = 0
                         TXBuff = ""
                     End If
                 End If
             Catch
+                Success = False
                 ByteInviati = 0
                 TXBuff = ""
             End Try
@@ -579,6 +582,7 @@ Partial Public Class IntX
                     ' and the plain banco. Each write entry is the prefix, one address byte and
                     ' one data byte.
                     char_comando &= Chr(j_i.banco + 128)
+                    Dim valore_tx As Integer = j_i.valore
                     Try
                         Select Case j_i.nbyte
 
@@ -587,14 +591,14 @@ Partial Public Class IntX
                                 ' on this assignment. A 3-byte value of 16777216 or more throws
                                 ' the same way. The Catch then leaves the whole signal out of
                                 ' TXBuff.
-                                If j_i.valore > 255 Then
-                                    HigherByte = Int(j_i.valore / 256)
+                                If valore_tx > 255 Then
+                                    HigherByte = Int(valore_tx / 256)
                                 Else
                                     HigherByte = 0
                                 End If
-                                ' After packing, j_i.valore holds only the low byte, which is the
+                                ' After packing, valore_tx holds only the low byte, which is the
                                 ' byte sent at BN.
-                                j_i.valore = j_i.valore - (HigherByte * 256)
+                                valore_tx = valore_tx - (HigherByte * 256)
                                 TXBuff &= char_comando & Chr(BN + (step_addr * 1)) & Chr(HigherByte)
                                 ByteInviati += 1
                             Case 1
@@ -603,25 +607,25 @@ Partial Public Class IntX
                                 ' A 3-byte value is split high byte first. For 70000,
                                 ' Int(70000/65536) = 1 leaves 4464, and Int(4464/256) = 17 leaves
                                 ' 112. So 1, 17 and 112 go to BN + 2*step, BN + step and BN.
-                                If j_i.valore > 65535 Then
-                                    HigherByte = Int(j_i.valore / 65536)
+                                If valore_tx > 65535 Then
+                                    HigherByte = Int(valore_tx / 65536)
                                 Else
                                     HigherByte = 0
                                 End If
-                                j_i.valore = j_i.valore - (HigherByte * 65536)
+                                valore_tx = valore_tx - (HigherByte * 65536)
                                 TXBuff &= char_comando & Chr(BN + (step_addr * 2)) & Chr(HigherByte)
                                 ByteInviati += 1
-                                If j_i.valore > 255 Then
-                                    HigherByte = Int(j_i.valore / 256)
+                                If valore_tx > 255 Then
+                                    HigherByte = Int(valore_tx / 256)
                                 Else
                                     HigherByte = 0
                                 End If
-                                j_i.valore = j_i.valore - (HigherByte * 256)
+                                valore_tx = valore_tx - (HigherByte * 256)
                                 TXBuff &= char_comando & Chr(BN + (step_addr * 1)) & Chr(HigherByte)
                                 ByteInviati += 1
                         End Select
                         'aggiungo i synk byte a separazione tra un tx e rx dei dati
-                        TXBuff &= char_comando & Chr(BN) & Chr(j_i.valore)
+                        TXBuff &= char_comando & Chr(BN) & Chr(valore_tx)
                         ' baud/9 is used as bytes per second, so sync is about how many bytes fill
                         ' 4 ms. At 9600 baud it is 4/(1000/1066.7) = 4.27, stored as 4, and the
                         ' loop from 0 to sync appends 5 NSTF filler bytes.
@@ -654,7 +658,7 @@ Partial Public Class IntX
                 ' False means a read-back byte differed from the value held in the signal list.
                 If Not RecuperoTestDatiDaBufferRX() Then
                     If Tentativi >= 5 Then
-                        If DebugMode Then MsgBox("Writing Failed,Done with error,exit", MsgBoxStyle.Critical)
+                        MsgBox("Writing Failed,Done with error,exit", MsgBoxStyle.Critical)
                         Exit While
                     Else
                         If DebugMode Then MsgBox("Writing Failed,Retrying..", MsgBoxStyle.Critical)
