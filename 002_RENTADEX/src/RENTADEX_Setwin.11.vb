@@ -105,8 +105,8 @@ Partial Public Class RentaDex_Setwin
                 If ParInputFrm.DialogResult = Windows.Forms.DialogResult.OK Then
                     Dim c, r As Integer
                     Dim c1, r1 As Integer
-                    c = 0
-                    r = 0
+                    c = TabGrid.SelectedCells.Item(0).ColumnIndex
+                    r = TabGrid.SelectedCells.Item(TabGrid.SelectedCells.Count - 1).ColumnIndex
                     c1 = TabGrid.SelectedCells.Item(0).RowIndex
                     r1 = TabGrid.SelectedCells.Item(TabGrid.SelectedCells.Count - 1).RowIndex
                     If c1 - r1 > 0 Then
@@ -118,8 +118,8 @@ Partial Public Class RentaDex_Setwin
                         Next
 
                     End If
-                    ' c and r are both 0 at this point, so this loop and the one at 131 only run
-                    ' when c - r > 0.
+                    ' c and r are the columns of the first and last selected cells, so this loop
+                    ' and the one at 131 only run when c - r > 0.
                     If c - r > 0 Then
                         For j = r To c
                             TabGrid.Item(j, c1).Value = ParInputFrm.y0 + (((ParInputFrm.y1 - ParInputFrm.y0)) / (c - r)) * (j - r)
@@ -136,10 +136,10 @@ Partial Public Class RentaDex_Setwin
                         Next
 
                     End If
-                    If c - r > 0 And c1 - r1 Then
+                    If c - r > 0 And c1 - r1 > 0 Then
                         For j = r1 + 1 To c1 - 1
                             For k = r + 1 To c - 1
-                                Int(TabGrid.Item(k, j).Value = TabGrid.Item(r, j).Value + (((TabGrid.Item(c, j).Value - TabGrid.Item(r, j).Value)) / (c - r)) * (k - r))
+                                TabGrid.Item(k, j).Value = Int(TabGrid.Item(r, j).Value + (((TabGrid.Item(c, j).Value - TabGrid.Item(r, j).Value)) / (c - r)) * (k - r))
 
                             Next
                         Next
