@@ -248,7 +248,7 @@ Partial Public Class RentaDex_Setwin
                     Try
                         ' An empty cell makes Value.ToString throw. The Catch then leaves the slot
                         ' unchanged in mode "A" unless the cell reads "P".
-                        If TabGrid.Rows(nrw - i).Cells(0).Value.ToString = "P" And settarget = "RPMInt" Then
+                        If TabGrid.Rows(If(Proporzionalita = "D", i - 1, nrw - i)).Cells(0).Value.ToString = "P" And settarget = "RPMInt" Then
                             arr(Startadd + i - 1) = 255 'oos
                         Else
                             ' The same "D" ordering rule as in mode "R" applies here.
@@ -319,7 +319,7 @@ Partial Public Class RentaDex_Setwin
                         If prop < vmin Then prop = vmin
                         IntX.array_tabella(Startadd + i - 1) = prop
 
-                        If Val(TabGrid.Rows(i - 1).Cells(0).Value).ToString = "P" And settarget = "RPMInt" Then
+                        If CStr(TabGrid.Rows(i - 1).Cells(0).Value) = "P" And settarget = "RPMInt" Then
                             IntX.array_tabella(Startadd + i - 1) = 255
                         End If
                     End Try
