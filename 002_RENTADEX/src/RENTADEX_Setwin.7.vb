@@ -58,7 +58,7 @@ Partial Public Class RentaDex_Setwin
             Case 3
                 IntX.ReadTab(IntX.temperatura.sensorepcb)
         End Select
-        AggiornaTabellaDaArray(255, "A", -50, 50, "D")
+        AggiornaTabellaDaArray(255, "A", 0, 255, "D")
         Me.TopMost = True
     End Sub
 
@@ -235,7 +235,7 @@ Partial Public Class RentaDex_Setwin
                 AggiornaArrayDaTabella(0, 24, "R", -50, 50, "D")
                 ' Index 25 follows the 25 correction rows 0 to 24 and holds the RPM setting. On
                 ' load, 0 there means the setting is off.
-                IntX.array_tabella(25) = Val(psirpm.Text)
+                IntX.array_tabella(25) = If(irpmen.Checked, Val(psirpm.Text), 0)
                 SalvaFileTab(SaveFile.FileName, IntX.array_tabella)
         End Select
         Label101.Text = System.IO.Path.GetFileNameWithoutExtension(SaveFile.FileName)
@@ -334,6 +334,7 @@ Partial Public Class RentaDex_Setwin
 
     Public Sub SalvaFileTab(ByVal NomeFile As String, ByVal obj As Object)
         Dim objWriter As New System.IO.StreamWriter(NomeFile)
+        Try
 
         ' The four header lines are skipped by the readers, so their count and order must stay in
         ' step with ApriFile.
@@ -351,6 +352,9 @@ Partial Public Class RentaDex_Setwin
 
         objWriter.Close()
         objWriter = Nothing
+        Finally
+            If objWriter IsNot Nothing Then objWriter.Close()
+        End Try
     End Sub
 
     Public Sub SalvaFileTab16(ByVal NomeFile As String, ByVal obj As Array)
@@ -378,10 +382,12 @@ Partial Public Class RentaDex_Setwin
 
     Public Sub ApriFile(ByVal NomeFile As String, ByVal obj As Object, ByVal index As Integer, ByVal index2 As Integer)
 
+        Dim objReader As System.IO.StreamReader = Nothing
         Try
-            Dim objReader As New System.IO.StreamReader(NomeFile)
+            objReader = New System.IO.StreamReader(NomeFile)
             Dim i As Integer
             Dim stringa As String
+            Dim buf(index) As Object
 
             ' These four header lines match what the save routines write. Only the lines after
             ' them hold table data.
@@ -393,12 +399,18 @@ Partial Public Class RentaDex_Setwin
             For y = 0 To index2
                 stringa = objReader.ReadLine
                 For i = 0 To index
-                    obj(i) = IntX.myasc(Mid(stringa, 1 + i, 1))
+                    buf(i) = IntX.myasc(Mid(stringa, 1 + i, 1))
                 Next
+            Next
+            For i = 0 To index
+                obj(i) = buf(i)
             Next
             objReader.Close()
             objReader = Nothing
         Catch
+            MsgBox("Errore lettura file", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Errore")
+        Finally
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
 
     End Sub
