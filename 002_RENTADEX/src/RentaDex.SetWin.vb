@@ -196,7 +196,7 @@ Partial Public Class RentaDex_Setwin
                         Next
                         IntX.attendi(20)
 
-                        IntX.StopIntQuery() : IntX.RefreshTimer.Enabled = False : End If
+                        IntX.StopIntQuery() : IntX.RefreshTimer.Enabled = True : End If
 
                 Case "XLC"
 
