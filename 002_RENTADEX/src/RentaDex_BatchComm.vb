@@ -16,6 +16,10 @@ Public Class RentaDex_BatchComm
         Me.Close()
     End Sub
 
+    Private Sub RentaDex_BatchComm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        RentaDex_Browser.Enabled = True
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         sendcomm()
         Me.Close()

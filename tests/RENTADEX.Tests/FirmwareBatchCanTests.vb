@@ -109,6 +109,12 @@ Public Class FirmwareBatchCanTests
         ChiudendoMessaggi(Sub() Gestore(b, "OpenFile_FileOk", New CancelEventArgs(), b.OpenFile))
         Assert.Equal(77, Leggi(7, 41)(0))
         Assert.True(b.IsDisposed)
+
+        ' Closed without running a command, the window gives the main window back.
+        Dim chiusa As New RentaDex_BatchComm
+        chiusa.Show()
+        chiusa.Close()
+        Assert.True(Global.RENTADEX.My.MyProject.Forms.RentaDex_Browser.Enabled)
     End Sub
 
     ''' <summary>A typed INIT OFF (Button1) is kept in the registry the login key lives in.</summary>
