@@ -9,7 +9,7 @@ Partial Public Class RentaDex_Browser
   Inherits System.Windows.Forms.Form
 
   Public Sub RicercaPorte()
-    Dim r As RegistryKey
+    Dim r As RegistryKey = Nothing
     Dim i As Integer
     Dim li As Integer
     Dim np As Integer = 0
@@ -59,6 +59,8 @@ Partial Public Class RentaDex_Browser
         End If
       Next
     Catch
+    Finally
+      If r IsNot Nothing Then r.Close()
     End Try
   End Sub
 
@@ -200,12 +202,14 @@ Partial Public Class RentaDex_Browser
   Public Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
     Try
+      Dim oldImage As System.Drawing.Image = PictureBox9.Image
 
       If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\" & LangDir & "\" & ComboBox1.Text & ".bmp") Then
         PictureBox9.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\" & LangDir & "\" & ComboBox1.Text & ".bmp")
       Else
         PictureBox9.Image = Nothing
       End If
+      If oldImage IsNot Nothing Then oldImage.Dispose()
     Catch : End Try
     ' While load is set, only the flag image and the strings below change; the forms and the menu
     ' are not rebuilt.
@@ -384,12 +388,12 @@ Partial Public Class RentaDex_Browser
           cfile = sender.selectednode.tag
         Catch : End Try
         If cfile <> Languages.GetWord("newfitt") And System.IO.File.Exists(cfile) Then
-          XLCViewer.Button10.Visible = True
           XLCViewer.Close()
 
           XLCViewer.TARGETFILE = cfile
 
           XLCViewer.Show()
+          XLCViewer.Button10.Visible = True
           XLCViewer.BringToFront()
         End If
     End Select
@@ -466,7 +470,7 @@ Partial Public Class RentaDex_Browser
   Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
     Dim wizard_view As New RentaDex_Wizard
     wizard_view.Show()
-    RentaDex_Wizard.ControlBox = True
+    wizard_view.ControlBox = True
   End Sub
 
 
