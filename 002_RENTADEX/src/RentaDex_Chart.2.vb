@@ -230,7 +230,7 @@ Partial Public Class RentaDex_Chart
         Chart1.Chart3D = False
 
         ' The Series(0..2) settings below expect the chart to already hold at least three series.
-        Chart1.NSeries = 0
+        Chart1.NSeries = 3
         Chart1.LineWidth = 3
 
         Chart1.AxisY.Title.Text = Languages.GetWord("Gas")
