@@ -280,6 +280,9 @@ Partial Public Class RentaDex_Chart
         ' are still filled.
         Try
             TrackBar1.Value = IntX.iniettore_gas.Offset_time.valore - 128
+        Catch
+        End Try
+        Try
             TrackBar2.Value = IntX.MapEditPoints(8) - 128
         Catch
         End Try
@@ -342,12 +345,16 @@ Partial Public Class RentaDex_Chart
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Chart1.AllowDrag = False
         Chart1.AllowDrop = False
+        Dim st = Timerchart.Enabled
         Timerchart.Enabled = False
+        IntX.modalita = "Idle"
         IntX.WriteMap(True)
         test_modalita()
 
         Chart1.AllowDrag = True
         Chart1.AllowDrop = True
+        Timerchart.Enabled = st
+        If st Then IntX.modalita = "RealTime"
     End Sub
 
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
@@ -387,12 +394,14 @@ Partial Public Class RentaDex_Chart
             If pet_start.Text = "" Or pet_stop.Text = "" Then
                 cvc = False
                 ApplicaFunzione(TextBox6.Text, 0.1, 25.5, "0,1", "25")
-                cvc = True
                 aggiorna_griglia_da_mappabase()
+                cvc = True
                 aggiorna_grafico_da_mappabase()
             Else
+                cvc = False
                 ApplicaFunzione(TextBox6.Text, 2, 25.5, pet_start.Text * 10, pet_stop.Text * 10)
                 aggiorna_griglia_da_mappabase()
+                cvc = True
                 aggiorna_grafico_da_mappabase()
             End If
         Else
