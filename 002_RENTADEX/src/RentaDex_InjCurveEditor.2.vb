@@ -24,10 +24,10 @@ Partial Public Class RentaDex_InjCurveEditor
             Gain_par = IntX.iniettore_gas.Gain.valore
             ' The offset is stored with a bias of 128: a stored 133 puts the slider at +5.
             Offset_par = IntX.iniettore_gas.Offset_time.valore - 128
+            SOFF.Value = Offset_par
             SMIN.Value = IntX.iniettore_benzina.Tinj_Minimo.valore
             TM.Text = Format(IntX.iniettore_benzina.Tinj_Minimo.valore / 10, "0.0")
             TOFF.Text = Format(IntX.iniettore_gas.Offset_time.valore / 10, "0.0")
-            SOFF.Value = Offset_par
         Catch
         End Try
 
@@ -88,7 +88,10 @@ Partial Public Class RentaDex_InjCurveEditor
         Dim _StringFlag As New StringFormat()
         _StringFlag.Alignment = StringAlignment.Center
         _StringFlag.LineAlignment = StringAlignment.Center
-        g.DrawString(_TabPage.Text, _TabFont, _TextBrush, _TabBounds, New StringFormat(_StringFlag))
+        g.DrawString(_TabPage.Text, _TabFont, _TextBrush, _TabBounds, _StringFlag)
+        _StringFlag.Dispose()
+        _TabFont.Dispose()
+        _TextBrush.Dispose()
     End Sub
     ''' <summary>
     ''' Applies every slider to the edit points and the offset, then rebuilds the map and redraws
@@ -182,16 +185,16 @@ Partial Public Class RentaDex_InjCurveEditor
                 If SC.Value < 249 Then
                     SC.Value = SB.Value + 1
                 Else
-                    SB.Value = 249
-                    SB.Maximum = 249
+                    SC.Value = 249
+                    SC.Maximum = 249
                 End If
             End If
             If SC.Value >= SD.Value Then
                 If SD.Value < 248 Then
                     SD.Value = SC.Value + 1
                 Else
-                    SB.Value = 248
-                    SB.Maximum = 248
+                    SD.Value = 248
+                    SD.Maximum = 248
                 End If
             End If
         Catch
