@@ -138,7 +138,7 @@ Partial Public Class RentaDex_RTMonitor
         CheckedListBox1.Items.Add(Languages.GetWord("RPMInt"))
 
         ' All chart series start hidden.
-        For i As Integer = 0 To monitor_segnali.NSeries
+        For i As Integer = 0 To monitor_segnali.NSeries - 1
 
             monitor_segnali.Series(i).Visible = False
         Next
@@ -324,11 +324,13 @@ Partial Public Class RentaDex_RTMonitor
                 manometro_map.Scale.Maximum = 2.5
                 manometro_map.Scale.MajorMarksRepeat = 0.25
                 manometro_map.Needle.Minimum = 0.2
+                manometro_map.Needle.Maximum = 2.5
             Case Else
                 manometro_map.Scale.Maximum = 2.5
                 manometro_map.Scale.MajorMarksRepeat = 0.25
 
                 manometro_map.Needle.Minimum = 0.2
+                manometro_map.Needle.Maximum = 2.5
         End Select
         ' Only the oCtANe platform with MatrixIntFlag set uses the matrix label and disables
         ' Label17.
