@@ -191,7 +191,7 @@ Partial Public Class RentaDex_RTMonitor
                     Case Is < 2
                         Me.manometro_map.Scale.Maximum = 2.5
                         Me.manometro_map.Scale.MajorMarksRepeat = 0.25
-                        Me.manometro_map.Needle.Minimum = 0.2
+                        Me.manometro_map.Needle.Maximum = 2.5
                 End Select
 
                 ' The divisor sets how PGas_massimo is scaled. With 300, divisor 1 gives 3 (a 5
@@ -437,7 +437,7 @@ Partial Public Class RentaDex_RTMonitor
                 barra_stato.Panels(1).Text = stato & GetWord("OnCom") & IntX.portmirror.Port & " @ " & IntX.portmirror.BaudRate & " bps"
 
             Case 2
-                barra_stato.Panels(3).Text = Format(Now, "dd/MM/yyyy") & " " & Format(Now, "hh:mm.ss")
+                barra_stato.Panels(3).Text = Format(Now, "dd/MM/yyyy") & " " & Format(Now, "HH:mm.ss")
         End Select
     End Sub
 
