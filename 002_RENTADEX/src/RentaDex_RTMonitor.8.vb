@@ -95,7 +95,7 @@ Partial Public Class RentaDex_RTMonitor
 
                 If IntX.rs232_connection = True Then
 
-                    IntX.modalita = "Idle"
+                    IntX.modalita = "RealTime"
                     Timer1.Enabled = True
 
                 End If
@@ -201,7 +201,7 @@ Partial Public Class RentaDex_RTMonitor
             ' The folder is created so the dialog can open in it.
             If Not System.IO.Directory.Exists(xlslog_path) Then MkDir(xlslog_path)
             SaveFile.InitialDirectory = xlslog_path
-            SaveFile.FileName = IntX.ECU.identita.valore + "_Datalog_" + Format(Now, "ddMMyyyy") + "_" + Format(Now, "hhmmss")
+            SaveFile.FileName = IntX.ECU.identita.valore + "_Datalog_" + Format(Now, "ddMMyyyy") + "_" + Format(Now, "HHmmss")
             SaveFile.ShowDialog()
 
             CheckBox9.Image = My.Resources.led_piccolo_grigio
