@@ -168,12 +168,16 @@ Partial Public Class RentaDex_Setwin
                 filetype = "CRPM" : SaveFile.Filter = "ZALRAZO CRPM Table File (*.rpmc)|*.rpmc"
             Case Else
                 filetype = "Table"
-                SensorType = ComboBox21.SelectedItem.ToString
-                If SensorType = "MAP" Then SaveFile.Filter = "ZALRAZO MAP Sensor File (*.sen_map)|*.sen_map" : Exit Select
-                If SensorType = "PGAS" Then SaveFile.Filter = "ZALRAZO PGAS Sensor File (*.sen_pgs)|*.sen_pgs" : Exit Select
-                If SensorType = "TEMP" Then SaveFile.Filter = "ZALRAZO TEMP Sensor File (*.sen_tem)|*.sen_tem" : Exit Select
-                If SensorType = "BOARDTEMP" Then SaveFile.Filter = "ZALRAZO Board TEMP Sensor File (*.sen_btem)|*.sen_btem" : Exit Select
-                SaveFile.Filter = "ECU Table Files (*.dtf;*.dcm;*.dim)|*.dtf;*.dcm;*.dim"
+                Try
+                    SensorType = ComboBox21.SelectedItem.ToString
+                    If SensorType = "MAP" Then SaveFile.Filter = "ZALRAZO MAP Sensor File (*.sen_map)|*.sen_map" : Exit Select
+                    If SensorType = "PGAS" Then SaveFile.Filter = "ZALRAZO PGAS Sensor File (*.sen_pgs)|*.sen_pgs" : Exit Select
+                    If SensorType = "TEMP" Then SaveFile.Filter = "ZALRAZO TEMP Sensor File (*.sen_tem)|*.sen_tem" : Exit Select
+                    If SensorType = "BOARDTEMP" Then SaveFile.Filter = "ZALRAZO Board TEMP Sensor File (*.sen_btem)|*.sen_btem" : Exit Select
+                    SaveFile.Filter = "ECU Table Files (*.dtf;*.dcm;*.dim)|*.dtf;*.dcm;*.dim"
+                Catch
+                    SaveFile.Filter = "All Files (*.*)|*.*"
+                End Try
         End Select
         Try
             ECUDirectoryList = Directory.GetFiles(Table_path, "*.dtf")
@@ -366,19 +370,22 @@ Partial Public Class RentaDex_Setwin
                     ' The sensor is chosen here by ComboBox21's index, while the file dialogs
                     ' match its item text. Reordering the combo items changes which reading drives
                     ' the cursor.
-                    Select Case ComboBox21.SelectedIndex
-                        Case 0
-                            ' In sensor mode the device reading is used directly as the row index,
-                            ' without reversal. This block has no Try, so a reading outside the
-                            ' grid's rows raises from the timer tick.
-                            TabGrid.Rows(IntX.pressione.MapADRES.valore).Selected = True
-                        Case 1
-                            TabGrid.Rows(IntX.pressione.PGasADRES.valore).Selected = True
-                        Case 2
-                            TabGrid.Rows(IntX.temperatura.NTCRidADRES.valore).Selected = True
-                        Case 3
-                            TabGrid.Rows(IntX.temperatura.NTCPCBADRES.valore).Selected = True
-                    End Select
+                    Try
+                        Select Case ComboBox21.SelectedIndex
+                            Case 0
+                                ' In sensor mode the device reading is used directly as the row index,
+                                ' without reversal. A reading outside the grid's rows is swallowed
+                                ' by the empty Catch.
+                                TabGrid.Rows(IntX.pressione.MapADRES.valore).Selected = True
+                            Case 1
+                                TabGrid.Rows(IntX.pressione.PGasADRES.valore).Selected = True
+                            Case 2
+                                TabGrid.Rows(IntX.temperatura.NTCRidADRES.valore).Selected = True
+                            Case 3
+                                TabGrid.Rows(IntX.temperatura.NTCPCBADRES.valore).Selected = True
+                        End Select
+                    Catch
+                    End Try
                     TabGrid.Refresh()
                 Case "CPG"
                     IntX.modalita = "RealTime"
