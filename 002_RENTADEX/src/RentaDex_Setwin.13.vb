@@ -34,7 +34,7 @@ Partial Public Class RentaDex_Setwin
 
                     Try
                         'verifico se sono in modalità speciale
-                        If TabGrid.Rows(nrw - ct).Cells(0).Value.ToString = "P" And settarget = "RPMInt" Then
+                        If TabGrid.Rows(ct - 1).Cells(0).Value.ToString = "P" And settarget = "RPMInt" Then
                             'se cosi assegnerò per ul valore 255 ctrl+ ALT + M in check zone map
                             'leggo l'ultimo valore e lo trascrivo nella cella
                             IntX.array_tabella(Startadd + ct - 1) = 255
@@ -84,7 +84,7 @@ Partial Public Class RentaDex_Setwin
 
                         IntX.array_tabella(Startadd + ct - 1) = ValReso
 
-                        Dim st = Val(TabGrid.Rows(ct - 1).Cells(0).Value)
+                        Dim st = Convert.ToString(TabGrid.Rows(ct - 1).Cells(0).Value)
                         If st.ToString = "P" And settarget = "RPMInt" Then
                             IntX.array_tabella(Startadd + ct - 1) = 255
                         End If
@@ -113,9 +113,9 @@ Partial Public Class RentaDex_Setwin
                             If Proporzionalita = "D" And byteSign = "L" Then
                                 'caso double of byte and L significant byte
                                 ValReso = Val(TabGrid.Rows(ct - 1).Cells(0).Value)
-                            Else
+                            ElseIf Not (Proporzionalita = "D" And byteSign = "H") Then
 
-                                ValReso = Val(TabGrid.Rows(nrw - ct)) - Int(Val(TabGrid.Rows(nrw - ct).Cells(0).Value) / 256)
+                                ValReso = Val(TabGrid.Rows(nrw - ct).Cells(0).Value) - Int(Val(TabGrid.Rows(nrw - ct).Cells(0).Value) / 256)
 
 
                             End If
@@ -164,11 +164,9 @@ Partial Public Class RentaDex_Setwin
 
                     Try
                         'verifico se sono in modalità speciale
-                        If settarget = "RPMInt" Then
-                            If TabGrid.Rows(nrw - ct).Cells(0).Value.ToString = "P" Then
-                                'se cosi assegnerò per ul valore 255 ctrl+ ALT + M in check zone map
-                                arr(Startadd + ct - 1) = 255
-                            End If
+                        If settarget = "RPMInt" AndAlso TabGrid.Rows(ct - 1).Cells(0).Value.ToString = "P" Then
+                            'se cosi assegnerò per ul valore 255 ctrl+ ALT + M in check zone map
+                            arr(Startadd + ct - 1) = 255
                         Else
 
                             'read and write
@@ -291,9 +289,9 @@ Partial Public Class RentaDex_Setwin
 
                         End If
 
-                        ' Only a value of 127 shows as "P". Any other value is clamped and shown
+                        ' Only a value of 255 shows as "P". Any other value is clamped and shown
                         ' as a whole number.
-                        If ValReso = &H7F And settarget = "RPMInt" Then
+                        If ValReso = &HFF And settarget = "RPMInt" Then
                             'se cosi assegnerò per ul valore 255 ctrl+ ALT + M in check zone map
                             TabGrid.Rows(ct - 1).Cells(0).Value = "P"
                         Else
@@ -427,26 +425,29 @@ Partial Public Class RentaDex_Setwin
     Sub REFGRIDCOLORBYVECT()
 
         Try
-            ' colore is set once, outside the loop, so a row holding 0 takes the colour of the row
-            ' before it.
+            ' colore is reset for each row, so a row holding 0 stays white.
             Dim colore As Color = Color.White
             'refresh griglia
             For ctr = 0 To TabGrid.RowCount - 1
+                colore = Color.White
                 ' Only a 24-row grid is shaded. Any other row count leaves every cell white.
                 If TabGrid.RowCount = 24 Then
                     ' Cell values are compared late-bound, so a "P" cell cannot be compared with
-                    ' 0. The exception ends the whole pass, and later rows keep their old colour.
+                    ' 0. The exception skips only that row, which stays white.
+                    Try
                     If TabGrid.Rows(ctr).Cells(0).Value > 0 Then
                         ' Positive values shade toward red by lowering green and blue to 255 - (3v
-                        ' + 40). For example, 10 gives 185. Above 71 the component goes negative,
-                        ' FromArgb throws, and colouring stops.
-                        colore = Color.FromArgb(255, 255, 255 - (TabGrid.Rows(ctr).Cells(0).Value * 3 + 40), 255 - (TabGrid.Rows(ctr).Cells(0).Value * 3 + 40))
+                        ' + 40). For example, 10 gives 185. Above 71 the component is held at 0.
+                        colore = Color.FromArgb(255, 255, Max(0, 255 - (TabGrid.Rows(ctr).Cells(0).Value * 3 + 40)), Max(0, 255 - (TabGrid.Rows(ctr).Cells(0).Value * 3 + 40)))
                     End If
                     If TabGrid.Rows(ctr).Cells(0).Value < 0 Then
                         ' Negative values lower only blue to 255 + v - 80. For example, -20 gives
-                        ' 155. Below -175 it goes negative and colouring stops.
+                        ' 155. Below -175 it goes negative and that row stays white.
                         colore = Color.FromArgb(255, 255, 255, 255 + (TabGrid.Rows(ctr).Cells(0).Value - 80))
                     End If
+                    Catch
+                        colore = Color.White
+                    End Try
                 End If
                 TabGrid.Rows(ctr).Cells(0).Style.BackColor = colore
             Next
@@ -461,9 +462,10 @@ Partial Public Class RentaDex_Setwin
     ''' remaining controls unchanged without notice.
     ''' </summary>
     Friend Sub apriiniett()
+        Dim objX As System.IO.StreamReader = Nothing
         Try
             Dim cardstate As Boolean
-            Dim objX As New System.IO.StreamReader(OpenFile.FileName)
+            objX = New System.IO.StreamReader(OpenFile.FileName)
             Dim stringa = objX.ReadLine
             stringa = objX.ReadLine
             stringa = objX.ReadLine
@@ -495,6 +497,7 @@ Partial Public Class RentaDex_Setwin
             Exit Sub
         Catch
         Finally
+            If objX IsNot Nothing Then objX.Close()
         End Try
     End Sub
 
