@@ -119,6 +119,7 @@ Partial Public Class RentaDex_Setwin
 
                 intx.listaporte(n) = ncom
             Next
+            appsub.Close()
         Catch
         End Try
 
@@ -232,6 +233,7 @@ Partial Public Class RentaDex_Setwin
         Exit Sub
 
 correggi_errore:
+        If objReader IsNot Nothing Then objReader.Close()
 
     End Sub
     ''' <summary>
@@ -243,13 +245,13 @@ correggi_errore:
         On Error GoTo correggi_errore
 
         Dim ottavino As String = ""
-        Dim objWriter2 As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\customset.dll")
 
         ottavino = ottavino + Chr(Tcomm.SelectedIndex)
         ottavino = ottavino + Chr(tacomm.SelectedIndex)
         ottavino = ottavino + Chr(pcommup.SelectedIndex)
         ottavino = ottavino + Chr(pcommdo.SelectedIndex)
         ottavino = ottavino + Chr(pmingas.SelectedIndex)
+        Dim objWriter2 As New System.IO.StreamWriter(My.Application.Info.DirectoryPath & "\customset.dll")
 
 
         objWriter2.WriteLine(ottavino)
