@@ -35,7 +35,7 @@ Partial Public Class RentaDex_Setwin
         For indice = 1 To numero_elementi
             stringa = (vmin + indice * interv) / DIVISORE
             If strformat Then
-                stringa1 = Format(Val(stringa), "0.00")
+                stringa1 = Format(CDbl(stringa), "0.00")
                 obj.Items.Add(stringa1)
             Else
                 obj.Items.Add(stringa)
@@ -204,7 +204,7 @@ Partial Public Class RentaDex_Setwin
                             IntX.ECU.tens_livello.nbyte = 2
                             ' Type 0 units report the level voltage as a 2-byte value in
                             ' millivolts. A raw 2500 shows as 2.50 V.
-                            IntX.ECU.tens_livello.coeff = "0,001"
+                            IntX.ECU.tens_livello.coeff = 0.001
                     End Select
                     ' Any failure here leaves signvalx showing its previous text.
                     spannotens = IntX.ECU.tens_livello.valore * IntX.ECU.tens_livello.coeff
