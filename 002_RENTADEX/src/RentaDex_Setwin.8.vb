@@ -195,6 +195,8 @@ Partial Public Class RentaDex_Setwin
                         IntX.attendinoev(1000)
 
                     End If
+                Else
+                    auto_programming = True
                 End If
             Else
 
@@ -341,6 +343,8 @@ Partial Public Class RentaDex_Setwin
             configFile = CreateObject("Scripting.FileSystemObject")
             configFileTxtStrm = configFile.OpenTextFile(My.Application.Info.DirectoryPath & "\" & PicBootS.ConfigFile, 1, False, 0)
         Catch
+            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("Failed")
+            Return
         End Try
 
 
@@ -364,6 +368,7 @@ Partial Public Class RentaDex_Setwin
             Label150.Text = Languages.GetWord("Writing") & "CFG MEM : " & idx2 & " bytes " & "(" & idx2 * 6.25 & "%)"
 
         Next
+        configFileTxtStrm.Close()
 
 
         label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("CMWRcom")
