@@ -132,11 +132,11 @@ Partial Public Class RentaDex_Setwin
         label74.Text = label74.Text & vbCrLf & GetWord("Connection on ") & "" & PicBootS.CommPort & GetWord(" at") & " 38400 bps"
         On Error GoTo ErrorHandler
         PicBootS.PortHandle = 0
+        PicBootS.PortHandle = OpenPIC(PicBootS.CommPort, PicBootS.BitRate, PicBootS.CommTimeOut)
         If (PicBootS.PortHandle < 0) Then
             label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " COM Port Error!"
             Exit Function
         End If
-        PicBootS.PortHandle = OpenPIC(PicBootS.CommPort, PicBootS.BitRate, PicBootS.CommTimeOut)
 
         DevID = ReadVersion()
         If IsNothing(DevID) Then
@@ -159,6 +159,10 @@ Partial Public Class RentaDex_Setwin
 ErrorHandler:
         label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("Error") & Err.Description
         Err.Clear()
+        If (PicBootS.PortHandle > 0) Then
+            ClosePIC(PicBootS.PortHandle)
+            PicBootS.PortHandle = 0
+        End If
     End Function
     Public Sub DisconnectDev()
         ' Clearing AbortFlag first lets any running erase or write loop stop at its next
@@ -191,7 +195,10 @@ ErrorHandler:
             ' CreateTextFile with overwrite set truncates the log on every call. The log therefore
             ' holds mismatches from the latest pass only.
             FileLog = obFSO.CreateTextFile(My.Application.Info.DirectoryPath & "\" & PicBootS.ErrorLogFile, True)
-        Catch
+        Catch ex As Exception
+            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("Error") & ex.Message
+            If FileRead IsNot Nothing Then FileRead.Close()
+            Exit Function
         End Try
 
         ' The loop runs only while AbortFlag stays 1. DoEvents lets the UI run handlers such as
@@ -229,6 +236,8 @@ ErrorHandler:
             RetCode = WritePIC(PicBootS.PortHandle, OutPut, BytesIn(0))
             If RetCode < 0 Then
                 WriteRangeDevMem = RetCode
+                FileRead.Close()
+                FileLog.Close()
                 Exit Function
             End If
 
@@ -244,9 +253,11 @@ ErrorHandler:
                     ErrCode = -101
                 Else
                     WriteRangeDevMem = RetCode
+                    FileRead.Close()
+                    FileLog.Close()
                     Exit Function
                 End If
-            Else
+            ElseIf ErrCode <> -101 Then
                 ErrCode = 1
             End If
             ' Progress is the address offset as a percentage of the range. Example: range 0 to
