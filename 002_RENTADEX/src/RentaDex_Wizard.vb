@@ -250,11 +250,11 @@ Public Class RentaDex_Wizard
                     IntX.ECU.note.valore = TextBox8.Text
                     IntX.ECU.targa.valore = TextBox1.Text
                     ' Brand and model are joined with a space. For example, "FIAT" and "PUNTO"
-                    ' give "FIAT PUNTO", 10 characters, which Mid(..., 1, 32) keeps whole.
+                    ' give "FIAT PUNTO", 10 characters, which is stored whole.
                     If Len(ComboBox1.Text & " " & ComboBox2.Text) > 31 Then
-                        IntX.ECU.automobile.valore = ComboBox1.Text & " " & ComboBox2.Text
+                        IntX.ECU.automobile.valore = Mid((ComboBox1.Text & " " & ComboBox2.Text), 1, 31)
                     Else
-                        IntX.ECU.automobile.valore = Mid((ComboBox1.Text & " " & ComboBox2.Text), 1, 32)
+                        IntX.ECU.automobile.valore = ComboBox1.Text & " " & ComboBox2.Text
                     End If
 
                     ' A date of "000000" triggers ECUInit. The wizard is disabled during the call,
@@ -503,7 +503,8 @@ Public Class RentaDex_Wizard
                     ' exception it stays disabled, while Me.Enabled below is always restored.
                     Button2.Enabled = True
 
-                Catch
+                Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 Me.Enabled = True
             Case 11 '12-- termine
@@ -523,7 +524,7 @@ Public Class RentaDex_Wizard
                 pb8.Image = MyResources.OK1
                 pb9.Image = MyResources.OK1
                 pb10.Image = MyResources.OK1
-                pb10.Image = MyResources.OK1
+                pb11.Image = MyResources.OK1
                 Label22.Text = l11.Text
 
                 ' Runs the browser's RadioButton1 click handler with Nothing arguments.
@@ -555,7 +556,7 @@ Public Class RentaDex_Wizard
                 Button2.Enabled = True
                 frame_auto.Visible = True
                 frame_inst.Visible = True
-                GroupBox2.Visible = False
+                GroupBox2.Visible = True
 
                 pb1.Image = MyResources.gear_321
                 pb2.Image = MyResources.NoAction1
@@ -576,8 +577,8 @@ Public Class RentaDex_Wizard
                 'marca modello e motorizzazione selezionati
                 Button3.Enabled = True
                 Button2.Enabled = True
-                frame_auto.Visible = True
-                frame_inst.Visible = True
+                frame_auto.Visible = False
+                frame_inst.Visible = False
                 GroupBox2.Visible = False
 
                 pb1.Image = MyResources.OK1
@@ -756,7 +757,7 @@ Public Class RentaDex_Wizard
                 pb8.Image = MyResources.OK1
                 pb9.Image = MyResources.OK1
                 pb10.Image = MyResources.OK1
-                pb10.Image = MyResources.OK1
+                pb11.Image = MyResources.OK1
                 Label22.Text = l11.Text
         End Select
     End Sub
