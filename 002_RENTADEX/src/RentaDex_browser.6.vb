@@ -116,16 +116,18 @@ Partial Public Class RentaDex_Browser
                     treeNodeX = New TreeNode
                     treeNodeX.Text = dit.Name
                     Try
-                        If tincre > ImageList1.Images.Count Then
-                            ImageList1.Images().RemoveAt(tincre)
-                        End If
+                        Do While ImageList1.Images.Count > tincre
+                            ImageList1.Images().RemoveAt(ImageList1.Images.Count - 1)
+                        Loop
                     Catch
                     End Try
 
                     If System.IO.File.Exists(rootDir.FullName & "\" & treeNodeX.Text & "\" & treeNodeX.Text & ".bmp") = True Then
                         ' The brand icon is taken from "<brand>\<brand>.bmp" inside the brand
                         ' folder. If that file is missing, the node uses image 0.
-                        ImageList1.Images().Add(tincre, System.Drawing.Bitmap.FromFile(rootDir.FullName & "\" & treeNodeX.Text & "\" & treeNodeX.Text & ".bmp"))
+                        Using brandBmp As System.Drawing.Image = System.Drawing.Bitmap.FromFile(rootDir.FullName & "\" & treeNodeX.Text & "\" & treeNodeX.Text & ".bmp")
+                            ImageList1.Images().Add(tincre, New System.Drawing.Bitmap(brandBmp))
+                        End Using
                         treeNodeX.ImageIndex = tincre
                     Else
                         ImageList1.Images().Add(tincre, ImageList1.Images(0))
