@@ -66,6 +66,8 @@ Partial Class RentaDex_Setwin
                 dummy6 = IntX.myasc(Mid(line, 6, 1))
 
             Catch
+                reader.Close()
+                Exit Sub
             End Try
 
             ' An optional second line holds each level as a high and low byte pair in thousandths.
@@ -185,6 +187,7 @@ Partial Class RentaDex_Setwin
         Dim writ_slv As System.IO.StreamWriter
         Dim outstream As String = ""
         writ_slv = New System.IO.StreamWriter(SaveFile.FileName)
+        Try
 
         writ_slv.WriteLine(VarApp.nome_applicazione & " - File Generator")
         writ_slv.WriteLine(SaveFile.FileName)
@@ -207,7 +210,9 @@ Partial Class RentaDex_Setwin
         outstream &= Chr(CDbl(rmx.Text) * 10)
         outstream &= Chr(CDbl(trop.Text) * 10)
         writ_slv.WriteLine(outstream)
-        writ_slv.Close()
+        Finally
+            writ_slv.Close()
+        End Try
         writ_slv = Nothing
     End Sub
 
@@ -219,6 +224,7 @@ Partial Class RentaDex_Setwin
         Dim writ_slv As System.IO.StreamWriter
         Dim outstream As String = ""
         writ_slv = New System.IO.StreamWriter(SaveFile.FileName)
+        Try
         writ_slv.WriteLine(VarApp.nome_applicazione & " - File Generator")
         writ_slv.WriteLine(SaveFile.FileName)
         writ_slv.WriteLine(Format(Now, "dd/MM/yyyy"))
@@ -253,7 +259,9 @@ Partial Class RentaDex_Setwin
         a = Int(CDbl(Sliv4.Text) * 1000 / 256) 'calcolo solo per compatibilit_ e non effetiva implementazione
         b = (CDbl(Sliv4.Text) * 1000) - (Int((CDbl(Sliv4.Text) * 1000) / 256) * 256) 'calcolo solo per compatibilit_ e non effetiva implementazione
 
-        writ_slv.Close()
+        Finally
+            writ_slv.Close()
+        End Try
         writ_slv = Nothing
     End Sub
 
@@ -283,9 +291,10 @@ Partial Class RentaDex_Setwin
     Friend Sub set_injector_param()
         Dim x, f, d, l, j As Byte
         Dim foff, fj As Byte
+        Dim timerOff As Boolean
         Try
             ' Each value must fit in a Byte once scaled. For example, rmx 25.6 gives 256, which
-            ' throws. The empty Catch then skips the whole write with no message.
+            ' throws. The Catch then skips the whole write and shows the error message.
             l = CDbl(rmn.Text) * 10
             j = CDbl(rmx.Text) * 10
             foff = CDbl(offset.Text) * 10
@@ -295,6 +304,7 @@ Partial Class RentaDex_Setwin
             x = CDbl(trop.Text) * 10
             IntX.commutatore.InjDia = CheckBox16.Checked
             RefreshTimer.Enabled = False
+            timerOff = True
             ' The setup and the user options are each written with a short pause after them. After
             ' command 55, the settings are read back so the form shows what the unit holds.
             IntX.ScriviSetupIniettoreGas(f, fj, d, l, j, foff, x)
@@ -305,8 +315,10 @@ Partial Class RentaDex_Setwin
             IntX.attendi(500)
             get_injector_param()
             RefreshTimer.Enabled = True
-        Catch
+        Catch er As Exception
+            MsgBox(er.Message)
         Finally
+            If timerOff Then RefreshTimer.Enabled = True
         End Try
     End Sub
 
