@@ -43,7 +43,7 @@ Partial Public Class TestPanel
         IntX.commutatore.OpzioniUtente.valore = IntX.myasc(Mid(funz, 10, 1))
         IntX.commutatore.OpzioniUtente2.valore = IntX.myasc(Mid(funz, 11, 1))
         ' The flags are refreshed from the [switch] byte read just above. The later [acoust]
-        ' section overwrites OpzioniUtente without refreshing them again.
+        ' section overwrites OpzioniUtente and refreshes them again.
         IntX.aggiorna_flags_opzioni_utente()
 
         funz = ReadParam(filecontent, "[levind]")
@@ -85,6 +85,7 @@ Partial Public Class TestPanel
         IntX.commutatore.AvvisoRiserva.valore = IntX.myasc(Mid(funz, 13, 1)) - 1
         IntX.commutatore.EventiAvvisi.valore = IntX.myasc(Mid(funz, 14, 1)) - 1
         IntX.commutatore.OpzioniUtente.valore = IntX.myasc(Mid(funz, 15, 1)) - 1
+        IntX.aggiorna_flags_opzioni_utente()
         funz = ReadParam(filecontent, "[injector]")
         IntX.iniettore_gas.pwm_freq.valore = IntX.myasc(Mid(funz, 1, 1))
         IntX.iniettore_gas.duty_cycle.valore = IntX.myasc(Mid(funz, 2, 1))
@@ -162,8 +163,8 @@ Partial Public Class TestPanel
         Next indice
 
         funz = ReadParam(filecontent, "[smap]")
-        For indice = 1 To 255
-            ' This loop starts at index 1, so entry 0 keeps whatever it held before the load.
+        For indice = 0 To 255
+            ' There are 256 entries, read from characters 2 to 257.
             array_SMAP(indice) = IntX.myasc(Mid(funz, indice + 2, 1))
         Next indice
 
