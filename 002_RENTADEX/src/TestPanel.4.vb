@@ -184,6 +184,8 @@ Partial Public Class TestPanel
 
     ' Write the selected default configuration to the ECU
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        Dim t1 As Boolean = Timer1.Enabled
+        Dim rt As Boolean = IntX.RefreshTimer.Enabled
         Try
             ' The same file is already loaded on combo selection; it is reloaded here so the write
             ' uses the currently shown name.
@@ -211,6 +213,9 @@ Partial Public Class TestPanel
             IntX.RefreshTimer.Enabled = a
 
         Catch
+            IntX.StopIntQuery()
+            Timer1.Enabled = t1
+            IntX.RefreshTimer.Enabled = rt
         End Try
 
     End Sub
@@ -533,7 +538,7 @@ Partial Public Class TestPanel
         IntX.RefreshTimer.Enabled = True
     End Sub
     Sub salvasetuptest_usb()
-        Dim sw As System.IO.StreamWriter
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
             Dim filename As String = My.Application.Info.DirectoryPath & "\" & VarApp.nome_applicazione & ".tsu"
             sw = New System.IO.StreamWriter(filename)
@@ -545,7 +550,7 @@ Partial Public Class TestPanel
             sw.WriteLine(filename)
 
             sw.WriteLine(Format(Now, "dd/MM/yyyy"))
-            sw.WriteLine(Format(Now, "hh:mm:ss"))
+            sw.WriteLine(Format(Now, "HH:mm:ss"))
 
             sw.WriteLine(TextBox7.Text) 'Il nome del codice
             sw.WriteLine(TextBox10.Text) 'Il nome del codice
@@ -560,15 +565,19 @@ Partial Public Class TestPanel
 
             sw.Close()
             sw = Nothing
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Try
+                If sw IsNot Nothing Then sw.Dispose()
+            Catch
+            End Try
         End Try
 
 
     End Sub
 
     Sub salvasetuptest_senspress()
-        Dim sw As System.IO.StreamWriter
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
             Dim filename As String = My.Application.Info.DirectoryPath & "\" & VarApp.nome_applicazione & ".tsp"
             sw = New System.IO.StreamWriter(filename)
@@ -578,7 +587,7 @@ Partial Public Class TestPanel
             sw.WriteLine(filename)
 
             sw.WriteLine(Format(Now, "dd/MM/yyyy"))
-            sw.WriteLine(Format(Now, "hh:mm:ss"))
+            sw.WriteLine(Format(Now, "HH:mm:ss"))
 
             ' Rows 0 and 1 must exist; CaricaParametri_senspress always adds exactly these two
             ' rows with PADD.
@@ -614,8 +623,12 @@ Partial Public Class TestPanel
 
             sw.Close()
             sw = Nothing
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Try
+                If sw IsNot Nothing Then sw.Dispose()
+            Catch
+            End Try
         End Try
     End Sub
 
