@@ -117,6 +117,7 @@ Partial Public Class TestPanel
             Else
                 Me.CheckBox1.Checked = False
             End If
+            fp1.Close()
         End If
     End Sub
     Public Sub Carica_default_test()
@@ -291,6 +292,7 @@ Partial Public Class TestPanel
                 Me.TextBox8.Text = Format(idpro_senspress_G, "0000")
             End If
 
+            fp1.Close()
         End If
     End Sub
     Public Sub CaricaParametri_usb()
