@@ -399,6 +399,7 @@ Module Variabili_applicazione
             Else
                 RegistryPath = RegistryPath + VerStr + "\InstallPath\"
                 RegKeyValue = Registry.LocalMachine.OpenSubKey(RegistryPath)
+                If RegKeyValue Is Nothing Then ApriFile(manpath, Nothing) : Exit Sub
                 ' The default value of InstallPath is the install folder. acrord32.exe is tried
                 ' first, then acrobat.exe. With neither, the shell opens the PDF.
                 tmp = RegKeyValue.GetValue("") & "\acrord32.exe"
@@ -530,6 +531,7 @@ Module Variabili_applicazione
             DMBFileReader.Close()
             DMBFileReader = Nothing
         Catch ex As Exception
+            DMBFileReader.Close()
         End Try
     End Sub
 
@@ -828,21 +830,22 @@ Fine:
         My.Forms.IntX.iniettore_benzina.Tinj_Reg.valore = My.Forms.IntX.myasc(Mid(prossimaRiga, 2, 1))
         ' Lines are read in the order SalvaSetupCalib writes them. On any error the remaining
         ' values keep their previous contents.
-        PetMinMap = CSng(DMBFileReader.ReadLine)
-        PetMinInjTime = CSng(DMBFileReader.ReadLine)
-        PetRegMap = CSng(DMBFileReader.ReadLine)
-        PetRegInjTime = CSng(DMBFileReader.ReadLine)
-        GasRegRef = CSng(DMBFileReader.ReadLine)
-        GasRegInjTime = CSng(DMBFileReader.ReadLine)
-        GasRegInt = CSng(DMBFileReader.ReadLine)
-        GasMinRef = CSng(DMBFileReader.ReadLine)
-        GasMinInjTime = CSng(DMBFileReader.ReadLine)
-        GasMinInt = CSng(DMBFileReader.ReadLine)
-        GasPGas = CSng(DMBFileReader.ReadLine)
-        PetMinRPM = CInt(DMBFileReader.ReadLine)
+        PetMinMap = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        PetMinInjTime = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        PetRegMap = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        PetRegInjTime = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasRegRef = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasRegInjTime = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasRegInt = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasMinRef = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasMinInjTime = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasMinInt = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        GasPGas = CSng(Split(DMBFileReader.ReadLine, " > ")(0))
+        PetMinRPM = CInt(Split(DMBFileReader.ReadLine, " > ")(0))
         DMBFileReader.Close()
         DMBFileReader = Nothing
 Fine:
+        If DMBFileReader IsNot Nothing Then DMBFileReader.Close()
     End Sub
 
     ''' <summary>
@@ -1095,13 +1098,13 @@ done:
                 ' Full match on all seven fields, RispApertura included.
                 If valore_frequenza = frequenza And valore_dutycyle = dutycyle And valore_tempospeedup = tempospeedup And valore_offset = offset And valore_resminp = resminp And valore_resmaxp = resmaxp And valore_risposta_apertura = risposta_apertura Then
                     If valore_stato_spupdis = 255 Then apert = 1 Else apert = 0
-                    If Not My.Forms.IntX.iniettore_gas.pwm_freq.valore = apert Then ris = Mid(file.Current, len2 + 1, len1 - (len2 + 4))
+                    If (apert = 1) = (tempospeedup <> 0) Then ris = Mid(file.Current, len2 + 1, len1 - (len2 + 4))
                 Else
                     ' Fallback that ignores RispApertura. It is reached only when all other fields
                     ' match and RispApertura differs, and it sets ok.
                     If valore_frequenza = frequenza And valore_dutycyle = dutycyle And valore_tempospeedup = tempospeedup And valore_offset = offset And valore_resminp = resminp And valore_resmaxp = resmaxp Then
                         If valore_stato_spupdis = 255 Then apert = 1 Else apert = 0
-                        If Not My.Forms.IntX.iniettore_gas.pwm_freq.valore = apert Then ris = Mid(file.Current, len2 + 1, len1 - (len2 + 4))
+                        If (apert = 1) = (tempospeedup <> 0) Then ris = Mid(file.Current, len2 + 1, len1 - (len2 + 4))
                         ok = True
                     End If
                 End If
@@ -1181,11 +1184,11 @@ done:
             End Try
         Loop
         ' The highest version is split into a major part and a two-digit minor part: 123 gives 1
-        ' and 23, so the result is Rad + "1.23.dfw". Below 100 the minor part stays 0, so 45 gives
-        ' Rad + "0.00.dfw". With no matching file the result is also Rad + "0.00.dfw".
+        ' and 23, so the result is Rad + "1.23.dfw". Below 100 the major part is 0, so 45 gives
+        ' Rad + "0.45.dfw". With no matching file the result is Rad + "0.00.dfw".
         Dim resto As Integer = Int(dai / 100)
         Dim decimo As Integer
-        If resto > 0 Then decimo = dai - (resto * 100)
+        decimo = dai - (resto * 100)
         Return Rad + resto.ToString + "." + Format(decimo, "00") + ".dfw"
     End Function
 #End Region

@@ -87,7 +87,7 @@ Public Class XlcTests
         MatrixIntFlag = False
         Try
             Directory.CreateDirectory(path_injtype)
-            File.WriteAllText(path_injtype & "Prova.dit", "RENTADEX" & vbCrLf & "x" & vbCrLf & "01/01/2020" & vbCrLf & "10:00:00" & vbCrLf & "(2" & Chr(25) & Chr(1) & Chr(10) & Chr(11) & "(" & Chr(5))
+            File.WriteAllText(path_injtype & "Prova.dit", "RENTADEX" & vbCrLf & "x" & vbCrLf & "01/01/2020" & vbCrLf & "10:00:00" & vbCrLf & "(2" & Chr(25) & Chr(255) & Chr(10) & Chr(11) & "(" & Chr(5))
             With Unita.iniettore_gas
                 .pwm_freq.valore = 40 : .duty_cycle.valore = 50 : .tempo_speed_up.valore = 25 : .Offset.valore = 10
                 .Res_min.valore = 11 : .Res_max.valore = 40 : .RispApertura.valore = 5
