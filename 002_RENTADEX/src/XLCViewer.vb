@@ -11,13 +11,16 @@ Public Class XLCViewer
                     RentaDex_Browser.SaveFile.FileName = ORTARGETFILE
                     RentaDex_Browser.SaveFile.Filter = "DEC Configuration File (*.xlc)|*.xlc"
                     RentaDex_Browser.Refresh()
-                    RentaDex_Browser.SaveFile.ShowDialog()
+                    If RentaDex_Browser.SaveFile.ShowDialog() <> DialogResult.OK Then
+                        e.Cancel = True
+                        Exit Sub
+                    End If
                     IntX.SOURCE = "ECU"
                 Case MsgBoxResult.No
                     IntX.SOURCE = "ECU"
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
-                    IntX.SOURCE = "ECU"
+                    Exit Sub
             End Select
         Else
             IntX.SOURCE = "ECU"
@@ -44,7 +47,7 @@ Public Class XLCViewer
         ' button, start in its folder.
         ORTARGETFILE = TARGETFILE
         ' The source stays "XLC" while this viewer is open. Every closing path sets it back to
-        ' "ECU", including the Cancel answer.
+        ' "ECU"; a cancelled close keeps it.
         IntX.SOURCE = "XLC"
         LoadXLC(TARGETFILE)
         Me.Text = VarApp.nome_applicazione + " " + versioneapplicazione + " - " + System.IO.Path.GetFileNameWithoutExtension(TARGETFILE) + "-ET" + CStr(IntX.ECU.ECU_type.valore)
