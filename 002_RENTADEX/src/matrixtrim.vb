@@ -100,6 +100,7 @@ Public Class MatrixTrim
                         If Mappa.Item(I, J).Value > 0 Then Mycolor = Color.FromArgb(255, 255, 255 - (Mappa.Item(I, J).Value * 3 + 40), 255 - (Mappa.Item(I, J).Value * 3 + 40))
                         If Mappa.Item(I, J).Value < 0 Then Mycolor = Color.FromArgb(255, 255, 255, 255 + (Mappa.Item(I, J).Value - 80))
                         Mappa.Item(I, J).Style.BackColor = Mycolor
+                        Mappa.Item(I, J).Style.ForeColor = Color.Empty
 
                     Else
                         Mappa.Item(I, J).Value = "P"
@@ -486,8 +487,8 @@ Public Class MatrixTrim
             ' Codes below 11 mean IRPM is on, so a stored 8 reads back as speed 3. Any other code
             ' turns it off with the spinner at 0.
             If xValueInt < 11 Then
-                psirpm.Text = 11 - xValueInt
                 irpmen.Checked = True
+                psirpm.Text = 11 - xValueInt
             Else
                 psirpm.Minimum = 0
                 psirpm.Text = 0
