@@ -43,7 +43,7 @@ Module Crypto
         strmRead.WriteLine(Variabili_applicazione.VarApp.nome_applicazione + " - Script File Generator")
         strmRead.WriteLine(path)
         strmRead.WriteLine(Format(Now, "dd/MM/yyyy"))
-        strmRead.WriteLine(Format(Now, "hh:mm:ss"))
+        strmRead.WriteLine(Format(Now, "HH:mm:ss"))
         strmRead.WriteLine("BSF")
         Dim S1 As String = ""
         Dim myP2 As String = My.Forms.RentaDex_BatchComm.process.Text

@@ -315,7 +315,7 @@ Partial Public Class RentaDex_Setwin
         objWriter.WriteLine(VarApp.nome_applicazione & " - Map File Generator")
         objWriter.WriteLine(NomeFile)
         objWriter.WriteLine(Format(Now(), "dd/MM/yyyy"))
-        objWriter.WriteLine(Format(Now(), "hh:mm:ss"))
+        objWriter.WriteLine(Format(Now(), "HH:mm:ss"))
 
         Dim i As Integer
         Dim stringa As String = ""
@@ -341,7 +341,7 @@ Partial Public Class RentaDex_Setwin
         objWriter.WriteLine(VarApp.nome_applicazione & " - Table File Generator")
         objWriter.WriteLine(NomeFile)
         objWriter.WriteLine(Format(Now(), "dd/MM/yyyy"))
-        objWriter.WriteLine(Format(Now(), "hh:mm:ss"))
+        objWriter.WriteLine(Format(Now(), "HH:mm:ss"))
 
         Dim i As Integer
         Dim stringa As String = ""
@@ -363,7 +363,7 @@ Partial Public Class RentaDex_Setwin
         objWriter.WriteLine(VarApp.nome_applicazione & " - Table File Generator")
         objWriter.WriteLine(NomeFile)
         objWriter.WriteLine(Format(Now(), "dd/MM/yyyy"))
-        objWriter.WriteLine(Format(Now(), "hh:mm:ss"))
+        objWriter.WriteLine(Format(Now(), "HH:mm:ss"))
 
         Dim i As Integer
         Dim stringa As String = ""

@@ -355,9 +355,8 @@ Partial Public Class RentaDex_Browser
 
         stbar.Text = Languages.GetWord("LangID")
         stbar.Text = stbar.Text + vbCrLf + get_dayofweek_it(Now.DayOfWeek) + " " + Format(Now, "dd/MM/yyyy")
-        ' "hh" is the 12-hour clock, and seconds follow a dot. For example, 14:05:09 shows as
-        ' "02:05.09".
-        stbar.Text = stbar.Text + vbCrLf + Format(Now, "hh:mm.ss")
+        ' Seconds follow a dot. For example, 14:05:09 shows as "14:05.09".
+        stbar.Text = stbar.Text + vbCrLf + Format(Now, "HH:mm.ss")
 
         IntX.AggiornaDescrizioneStato()
         stato_start = IntX.commutatore.DescrizioneStato.valore

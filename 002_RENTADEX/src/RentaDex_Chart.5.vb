@@ -378,7 +378,7 @@ Partial Public Class RentaDex_Chart
         ' -127.
         If TextBox6.Text = "M3EXP" Then
             Dim line As String
-            line = "Table_read    ; Esportata da: " & Me.Text & " il giorno " & Format(Now, "dd/MM/yyy") & " alle ore " & Format(Now, "hh:mm.ss") & Chr(13) & Chr(10) &
+            line = "Table_read    ; Esportata da: " & Me.Text & " il giorno " & Format(Now, "dd/MM/yyy") & " alle ore " & Format(Now, "HH:mm.ss") & Chr(13) & Chr(10) &
                    "   addwf    PCL, f  " & Chr(13) & Chr(10)
             Dim x_front(250) As Integer
             For i As Integer = 0 To 249

@@ -18,9 +18,8 @@ Partial Public Class RentaDex_RTMonitor
         If CheckBox4.Checked Then
             Try
 
-                ' The title is the form caption followed by the current date and time. "hh" is the
-                ' 12-hour hour.
-                monitor_segnali.Titles(0).Text = Me.Text + Format(Now, "dd/MM/yyyy") + " -  " + Format(Now, "hh:mm.ss")
+                ' The title is the form caption followed by the current date and time.
+                monitor_segnali.Titles(0).Text = Me.Text + Format(Now, "dd/MM/yyyy") + " -  " + Format(Now, "HH:mm.ss")
                 monitor_segnali.Update()
                 monitor_segnali.Refresh()
 
@@ -276,7 +275,7 @@ Partial Public Class RentaDex_RTMonitor
                     ' With 5 visible series the indexes run 0..7, values fill 2..6, and slot 7
                     ' stays Nothing.
                     Dim DatalogData3(somma + 2) As Object
-                    DatalogData3(0) = Format(Now, "hh:mm.ss")
+                    DatalogData3(0) = Format(Now, "HH:mm.ss")
                     DatalogData3(1) = IntX.commutatore.DescrizioneStato.valore
                     ' somma is reused as the write position, starting after the time and
                     ' switch-state columns.

@@ -147,12 +147,12 @@ Partial Public Class RentaDex_Setwin
                 Else
                     PicBootS.CommPort = "COM" & IntX.mors232.Port
                 End If
-                label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("BootloaderEnable")
+                label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("BootloaderEnable")
 
 
                 IntX.AbilitaBootloader()
 
-                label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("ECUReboot")
+                label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("ECUReboot")
 
                 ' The refresh timer is stopped and the lost-packet counter cleared so normal
                 ' polling does not run while the unit reboots.
@@ -170,7 +170,7 @@ Partial Public Class RentaDex_Setwin
                 IntX.rs232_connection = False
                 IntX.attendi(1000)
                 IntX.attendinoev(2000)
-                label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("BootloaderConnection")
+                label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("BootloaderConnection")
 
 
                 label74.SelectionStart = label74.Text.Length
@@ -258,13 +258,13 @@ Partial Public Class RentaDex_Setwin
         ' steps run but marks the result as failed.
         If _Status = -100 Then
 
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMERint")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMERint")
             Return
         ElseIf _Status = 1 Then
 
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMERcom")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMERcom")
         Else
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMERfai")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMERfai")
             OperationResult = False
         End If
 
@@ -274,13 +274,13 @@ Partial Public Class RentaDex_Setwin
         _Status = EraseRangeDevMem(PicBootS.UserIDAddrL, PicBootS.UserIDAddrH, "EEPROM Memory")
 
         If _Status = -100 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMERint")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMERint")
 
             Return
         ElseIf _Status = 1 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMERcom")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMERcom")
         Else
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMERfai")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMERfai")
             OperationResult = False
         End If
         label74.SelectionStart = label74.Text.Length
@@ -289,18 +289,18 @@ Partial Public Class RentaDex_Setwin
 
         _Status = WriteRangeDevMem(PicBootS.DeviceWrtBlock, PicBootS.DevBytesPerAddr, CByte(2), PicBootS.ProgMemFile, PicBootS.ProgMemAddrL, PicBootS.ProgMemAddrH, "Program Memory")
         If _Status = -100 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMWRint")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMWRint")
             Return
         ElseIf _Status = -101 Then
 
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMWRint")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMWRint")
             Return
 
         ElseIf _Status = 1 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMWRcom")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMWRcom")
 
         Else
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("PMWRfai")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("PMWRfai")
             OperationResult = False
         End If
 
@@ -309,18 +309,18 @@ Partial Public Class RentaDex_Setwin
 
         _Status = WriteRangeDevMem(CByte(1), CByte(1), CByte(5), PicBootS.EEDataFile, PicBootS.EEDataAddrL, PicBootS.EEDataAddrH, "EEPROM Memory")
         If _Status = -100 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMWRint")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMWRint")
 
             Return
         ElseIf _Status = -101 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMWRint")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMWRint")
 
             Return
         ElseIf _Status = 1 Then
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMWRcom")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMWRcom")
 
         Else
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("EMWRfai")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("EMWRfai")
             OperationResult = False
 
         End If
@@ -343,7 +343,7 @@ Partial Public Class RentaDex_Setwin
             configFile = CreateObject("Scripting.FileSystemObject")
             configFileTxtStrm = configFile.OpenTextFile(My.Application.Info.DirectoryPath & "\" & PicBootS.ConfigFile, 1, False, 0)
         Catch
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("Failed")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("Failed")
             Return
         End Try
 
@@ -371,18 +371,18 @@ Partial Public Class RentaDex_Setwin
         configFileTxtStrm.Close()
 
 
-        label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("CMWRcom")
+        label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("CMWRcom")
 
         Label150.Text = ""
         ' A failure status that did not abort ends here as Failed and resets the progress bar.
         If OperationResult = True Then
 
 
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("Completed")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("Completed")
 
         Else
 
-            label74.Text = label74.Text + vbCrLf + Format(Now, "hh:mm.ss") & " " & Languages.GetWord("Failed")
+            label74.Text = label74.Text + vbCrLf + Format(Now, "HH:mm.ss") & " " & Languages.GetWord("Failed")
 
             ProgressBar1.Value = 0
 

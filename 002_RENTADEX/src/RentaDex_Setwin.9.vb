@@ -38,12 +38,12 @@ Partial Public Class RentaDex_Setwin
         ' Only an abort (-100) ends the whole sequence. Other failures are logged and the next
         ' stage still runs.
         If RetCode = -100 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMERint")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMERint")
             Exit Sub
         ElseIf RetCode = 1 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMERcom")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMERcom")
         Else
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMERfai")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMERfai")
             Status = False
         End If
         ' label74 is a TextBox. Moving the caret to the end keeps the newest log line in view.
@@ -54,12 +54,12 @@ Partial Public Class RentaDex_Setwin
         'erase config memory
         RetCode = EraseRangeDevMem(PicBootS.UserIDAddrL, PicBootS.UserIDAddrH, "EEPROM Memory")
         If RetCode = -100 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMERint")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMERint")
             Exit Sub
         ElseIf RetCode = 1 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMERcom")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMERcom")
         Else
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMERfai")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMERfai")
             Status = False
         End If
         label74.SelectionStart = label74.Text.Length
@@ -69,15 +69,15 @@ Partial Public Class RentaDex_Setwin
         BCmd = 2
         RetCode = WriteRangeDevMem(PicBootS.DeviceWrtBlock, PICbootloader.PicBootS.DevBytesPerAddr, BCmd, PICbootloader.PicBootS.ProgMemFile, PICbootloader.PicBootS.ProgMemAddrL, PICbootloader.PicBootS.ProgMemAddrH, "Program Memory")
         If RetCode = -100 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMWRint")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMWRint")
             Exit Sub
         ElseIf RetCode = -101 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMWRint")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMWRint")
             Exit Sub
         ElseIf RetCode = 1 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMWRcom")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMWRcom")
         Else
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("PMWRfai")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("PMWRfai")
             Status = False
         End If
         label74.SelectionStart = label74.Text.Length
@@ -90,15 +90,15 @@ Partial Public Class RentaDex_Setwin
         BytsPerAddr = 1
         RetCode = WriteRangeDevMem(BlockSize, BytsPerAddr, BCmd, PICbootloader.PicBootS.EEDataFile, PICbootloader.PicBootS.EEDataAddrL, PICbootloader.PicBootS.EEDataAddrH, "EEPROM Memory")
         If RetCode = -100 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMWRint")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMWRint")
             Exit Sub
         ElseIf RetCode = -101 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMWRint")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMWRint")
             Exit Sub
         ElseIf RetCode = 1 Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMWRcom")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMWRcom")
         Else
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("EMWRfai")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("EMWRfai")
             Status = False
         End If
         label74.SelectionStart = label74.Text.Length
@@ -134,13 +134,13 @@ Partial Public Class RentaDex_Setwin
         PicBootS.PortHandle = 0
         PicBootS.PortHandle = OpenPIC(PicBootS.CommPort, PicBootS.BitRate, PicBootS.CommTimeOut)
         If (PicBootS.PortHandle < 0) Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " COM Port Error!"
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " COM Port Error!"
             Exit Function
         End If
 
         DevID = ReadVersion()
         If IsNothing(DevID) Then
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("devnotfound")
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("devnotfound")
             'Close channel
             AbortFlag = 0
             If (PicBootS.PortHandle > 0) Then
@@ -150,14 +150,14 @@ Partial Public Class RentaDex_Setwin
 
             Exit Function
         End If
-        label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & DevID
-        label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " Target device :" & ReadDeviceID()
-        label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & PicBootS.DeviceName
-        label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("Founded")
+        label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & DevID
+        label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " Target device :" & ReadDeviceID()
+        label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & PicBootS.DeviceName
+        label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("Founded")
         ConnectToPIC = True
         Exit Function
 ErrorHandler:
-        label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("Error") & Err.Description
+        label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("Error") & Err.Description
         Err.Clear()
         If (PicBootS.PortHandle > 0) Then
             ClosePIC(PicBootS.PortHandle)
@@ -196,7 +196,7 @@ ErrorHandler:
             ' holds mismatches from the latest pass only.
             FileLog = obFSO.CreateTextFile(My.Application.Info.DirectoryPath & "\" & PicBootS.ErrorLogFile, True)
         Catch ex As Exception
-            label74.Text = label74.Text & vbCrLf & Format(Now, "hh:mm.ss") & " " & GetWord("Error") & ex.Message
+            label74.Text = label74.Text & vbCrLf & Format(Now, "HH:mm.ss") & " " & GetWord("Error") & ex.Message
             If FileRead IsNot Nothing Then FileRead.Close()
             Exit Function
         End Try

@@ -192,7 +192,7 @@ Partial Class RentaDex_Setwin
         writ_slv.WriteLine(VarApp.nome_applicazione & " - File Generator")
         writ_slv.WriteLine(SaveFile.FileName)
         writ_slv.WriteLine(Format(Now, "dd/MM/yyyy"))
-        writ_slv.WriteLine(Format(Now, "hh:mm:ss"))
+        writ_slv.WriteLine(Format(Now, "HH:mm:ss"))
         'Versione Universale
         outstream &= Chr(CInt(FRQ.Text))
         outstream &= Chr(CInt(DC.Text))
@@ -228,7 +228,7 @@ Partial Class RentaDex_Setwin
         writ_slv.WriteLine(VarApp.nome_applicazione & " - File Generator")
         writ_slv.WriteLine(SaveFile.FileName)
         writ_slv.WriteLine(Format(Now, "dd/MM/yyyy"))
-        writ_slv.WriteLine(Format(Now, "hh:mm:ss"))
+        writ_slv.WriteLine(Format(Now, "HH:mm:ss"))
         Dim col7 As Integer
 
         If Centpu.Checked = True Then

@@ -295,7 +295,7 @@ Partial Public Class TestPanel
             objWriter.WriteLine(VarApp.nome_applicazione & " - Test file")
             objWriter.WriteLine(scheda)
             objWriter.WriteLine(Format(Now, "dd/MM/yyyy"))
-            objWriter.WriteLine(Format(Now, "hh:mm:ss"))
+            objWriter.WriteLine(Format(Now, "HH:mm:ss"))
             objWriter.WriteLine((VbattMn))
             objWriter.WriteLine((VbattMx))
             objWriter.WriteLine((VperMn))

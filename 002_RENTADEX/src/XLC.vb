@@ -577,7 +577,7 @@ Module XLC
         sr.WriteLine(My.Computer.Name) 'Nome del computer
         sr.WriteLine(My.User.Name) 'Nome dell'utente di Windows
         sr.WriteLine(Format(Now(), "dd/MM/yyyy"))
-        sr.WriteLine(Format(Now(), "hh:mm:ss"))
+        sr.WriteLine(Format(Now(), "HH:mm:ss"))
         Filestring = ""
 
         'Commutatore & macro	[switch]

@@ -422,7 +422,7 @@ Public Class MatrixTrim
         t_file.WriteLine(Variabili_applicazione.VarApp.nome_applicazione & " - File Generator")
         t_file.WriteLine(NomeFile)
         t_file.WriteLine(Format(Now, "dd/MM/yyyy"))
-        t_file.WriteLine(Format(Now, "hh:mm:ss"))
+        t_file.WriteLine(Format(Now, "HH:mm:ss"))
 
         Try
             For i = 0 To index2
