@@ -19,10 +19,10 @@ Partial Public Class IntX
 
         Dim dec As Integer
         Dim x, cilindro, i, jj, S As Integer
-        Dim gas As Byte
+        Dim HigherByte As Byte
         Dim ind As Integer
         Dim si As segnale
-        Dim readbackedo, ecuOKK As String
+        Dim char_comando, ecuOKK As String
         Dim NF As Byte
         Dim tempns As Integer
 
@@ -56,7 +56,7 @@ Partial Public Class IntX
                     ind = (si.indirizzo + si.index)
                     NF = si.addstep
 
-                    readbackedo = Chr(NSTF) & Chr(STF) & Chr(si.banco + 128)
+                    char_comando = Chr(NSTF) & Chr(STF) & Chr(si.banco + 128)
 
 
                     Try
@@ -66,31 +66,31 @@ Partial Public Class IntX
                         If si.nbyte <> 2 And si.nbyte <> 1 Then
 
                             If si.valore > 65535 Then
-                                gas = Int(si.valore / 65536)
+                                HigherByte = Int(si.valore / 65536)
                             Else
-                                gas = 0
+                                HigherByte = 0
                             End If
 
-                            si.valore = si.valore - gas * 65536
-                            TXBuff = TXBuff & readbackedo & Chr(ind + (NF * 2)) & Chr(gas)
+                            si.valore = si.valore - HigherByte * 65536
+                            TXBuff = TXBuff & char_comando & Chr(ind + (NF * 2)) & Chr(HigherByte)
                             ByteInviati = ByteInviati + 1
 
                         End If
 
                         If si.nbyte <> 1 Then
                             If si.valore > 255 Then
-                                gas = Int(si.valore / 256)
+                                HigherByte = Int(si.valore / 256)
                             Else
-                                gas = 0
+                                HigherByte = 0
                             End If
 
-                            si.valore = si.valore - gas * 256
-                            TXBuff = TXBuff & readbackedo & Chr(ind + (NF * 1)) & Chr(gas)
+                            si.valore = si.valore - HigherByte * 256
+                            TXBuff = TXBuff & char_comando & Chr(ind + (NF * 1)) & Chr(HigherByte)
                             ByteInviati = ByteInviati + 1
                         End If
 
                         ' The low byte always goes last, at the base address ind.
-                        TXBuff = TXBuff & readbackedo & Chr(ind) & Chr(si.valore)
+                        TXBuff = TXBuff & char_comando & Chr(ind) & Chr(si.valore)
 
 
                         ' This works out roughly 4 ms of line time, counted as 9 bits per byte. At
@@ -127,10 +127,10 @@ Partial Public Class IntX
     End Sub
 
     ''' <summary>
-    ''' Writes the elements start..limite of Targert_array as a single STF-framed batch. The bank
+    ''' Writes the elements start..limite of Target_array as a single STF-framed batch. The bank
     ''' gets +128 to mark a write, and one NSTF closes the batch.
     ''' </summary>
-    Public Sub ScriviArray(ByVal obj As segnale, ByVal Targert_array As Object, ByVal start As Integer, ByVal limite As Integer)
+    Public Sub ScriviArray(ByVal obj As segnale, ByVal Target_array As Object, ByVal start As Integer, ByVal limite As Integer)
         Dim cont, address, x As Integer
         Dim si As segnale
         If SOURCE = "ECU" Then
@@ -149,9 +149,9 @@ Partial Public Class IntX
 
             For cont = start To limite
                 If address + cont < 256 Then
-                    TXBuff = TXBuff & Chr(STF) & Chr(si.banco + 128) & Chr(address + cont) & Chr(Targert_array(cont))
+                    TXBuff = TXBuff & Chr(STF) & Chr(si.banco + 128) & Chr(address + cont) & Chr(Target_array(cont))
                 Else
-                    TXBuff = TXBuff & Chr(STF) & Chr(si.banco + Int((address + cont) / 256) + 128) & Chr(address + cont - Int((address + cont) / 256) * 256) & Chr(Targert_array(cont))
+                    TXBuff = TXBuff & Chr(STF) & Chr(si.banco + Int((address + cont) / 256) + 128) & Chr(address + cont - Int((address + cont) / 256) * 256) & Chr(Target_array(cont))
                 End If
             Next
             ByteInviati = limite + 1
@@ -169,7 +169,7 @@ Partial Public Class IntX
     ''' Asks for one reply per element from Start to limite. Addresses that go past 255 move on into
     ''' the next bank.
     ''' </summary>
-    Public Sub TrasmettiArray(ByVal obj As segnale, ByVal Targert_array As Object, ByVal Start As Integer, ByVal limite As Integer)
+    Public Sub TrasmettiArray(ByVal obj As segnale, ByVal Target_array As Object, ByVal Start As Integer, ByVal limite As Integer)
 
         Dim cont, address, x As Integer
         Dim si As segnale
@@ -226,7 +226,7 @@ Partial Public Class IntX
     ''' Reads limite+1 consecutive bytes of a string signal. Any exception stops the batch without
     ''' reporting it.
     ''' </summary>
-    Public Sub TrasmettiArray(ByVal obj As segnale_stringa, ByVal Targert_array As Object, ByVal limite As Byte)
+    Public Sub TrasmettiArray(ByVal obj As segnale_stringa, ByVal Target_array As Object, ByVal limite As Byte)
         Dim cont, address As Integer
         Dim si As segnale_stringa
 
