@@ -29,8 +29,6 @@ Module Crypto
                 strmRead = Nothing
             End If
             ApriScriptFile = retval
-        Catch
-            Throw
         Finally
             If strmRead IsNot Nothing Then strmRead.Close()
         End Try
