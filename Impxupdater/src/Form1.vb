@@ -206,7 +206,10 @@ Public Class Form1
             Try
                 download.DownloadFileAsync(New Uri(web_address & cliente & "/" & files_to_update(0)), crea_directory(install_folder & files_to_update(0).Replace("/", "\")))
             Catch ex As Exception
-
+                Btn_check.Enabled = True
+                Btn_download.Enabled = True
+                Btn_cancel.Enabled = False
+                downloading = False
             End Try
 
         Else

@@ -176,8 +176,9 @@ Partial Public Class RentaDex_CANInt
             Else
             End If
         ElseIf base = "hex" Then
-            ' Text that IsNumeric accepts skips the per-character hex digit check.
-            If IsNumeric(txt.Text) = True Then
+            ' Text that IsNumeric accepts as a hex number (with "&H" in front) skips the
+            ' per-character hex digit check.
+            If IsNumeric("&H" & txt.Text) = True Then
                 Good = True
             Else
                 If txt.Text.Length > 0 Then

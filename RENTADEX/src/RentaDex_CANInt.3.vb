@@ -24,11 +24,12 @@ Partial Public Class RentaDex_CANInt
     End Sub
     Private Sub Cmb_freq_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_freq.SelectedIndexChanged
         ' Timer.Interval is in milliseconds, and the text is converted to an integer. TextChanged
-        ' handles the same conversion for typed values.
+        ' handles the same conversion for typed values, and keeps the last interval while the
+        ' text is not a number above 0.
         ContSend.Interval = Cmb_freq.Text
     End Sub
     Private Sub Cmb_freq_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_freq.TextChanged
-        ContSend.Interval = Cmb_freq.Text
+        If IsNumeric(Cmb_freq.Text) AndAlso Cmb_freq.Text > 0 Then ContSend.Interval = Cmb_freq.Text
     End Sub
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox8.SelectedIndexChanged, ComboBox7.SelectedIndexChanged, ComboBox6.SelectedIndexChanged, ComboBox5.SelectedIndexChanged, ComboBox4.SelectedIndexChanged, ComboBox3.SelectedIndexChanged, ComboBox2.SelectedIndexChanged, ComboBox1.SelectedIndexChanged
 

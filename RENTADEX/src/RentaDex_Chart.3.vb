@@ -36,7 +36,7 @@ Partial Public Class RentaDex_Chart
                         valore_da_inserire = valore_griglia + 127
                         If valore_da_inserire > 255 Then valore_da_inserire = 255
                     Catch
-                        valore_griglia = 129
+                        valore_da_inserire = 129
                         Mappa.Rows(Rt).Cells(Rg).Value = "0,0"
                         MsgBox("Sintax Error", vbCritical, "Errore")
                     End Try
@@ -245,7 +245,7 @@ Partial Public Class RentaDex_Chart
             For incr_x = 0 To 31
                 ' Dt needs at least 8 rows of 32 columns. Each value is stored in tenths.
                 riga = Dt.Rows(tempo).Item(incr_x)
-                IntX.array_mappa_benzina(incr_x + (tempo * 31)) = riga * 10
+                IntX.array_mappa_benzina(incr_x + (tempo * 32)) = riga * 10
             Next
         Next
     End Sub

@@ -120,10 +120,10 @@ Partial Public Class RentaDex_Chart
                                 For cnt = 0 To 251
 
 
-                                    If (ARG1 <> 0 And ARG1 < vmn) Then valararg1 = vmn : MsgBox("Underflow Value Error", MsgBoxStyle.Critical, "Underflow Value Error")
+                                    If (ARG1 <> 0 And ARG1 < vmn) Then ARG1 = vmn : MsgBox("Underflow Value Error", MsgBoxStyle.Critical, "Underflow Value Error")
 
                                     If (ARG1 * 10 - cnt) > 127 Then
-                                        valararg1 = 12.7
+                                        valararg1 = 127
                                     Else
                                         valararg1 = (ARG1 * 10) - cnt
                                     End If
@@ -179,6 +179,8 @@ Partial Public Class RentaDex_Chart
                             For cnt = pet_start.Text * 10 To pet_stop.Text * 10
 
                                 valint = IntX.array_mappa_base_gas(cnt) + (ARG1 * 10)
+                                If valint > 255 Then valint = 255
+                                If valint < 0 Then valint = 0
                                 IntX.array_mappa_base_gas(cnt) = valint
 
                             Next cnt

@@ -11,10 +11,10 @@ Partial Public Class RentaDex_Chart
     Public Sub aggiornamappa_am() ' sub per variazione mappa base gas datagrid->aggiorna_grafico_da_mappabase->aggiorna_griglia_da_mappabase
         'controllo scalini
 
-        If TextBox7.Text < TextBox11.Text Then
+        If IsNumeric(TextBox7.Text) AndAlso IsNumeric(TextBox11.Text) AndAlso CDbl(TextBox7.Text) < CDbl(TextBox11.Text) Then
             TextBox11.Text = TextBox7.Text
         End If
-        If TextBox5.Text < TextBox11.Text Then
+        If IsNumeric(TextBox5.Text) AndAlso IsNumeric(TextBox11.Text) AndAlso CDbl(TextBox5.Text) < CDbl(TextBox11.Text) Then
             TextBox5.Text = TextBox11.Text
         End If
 
@@ -422,7 +422,7 @@ Partial Public Class RentaDex_Chart
                 cvc = True
             End If
         Catch
-
+            cvc = True
         End Try
     End Sub
 
@@ -436,7 +436,7 @@ Partial Public Class RentaDex_Chart
                 cvc = True
             End If
         Catch
-
+            cvc = True
         End Try
     End Sub
 End Class

@@ -42,8 +42,8 @@ Friend Module DataloggerOutput
             lista_segnali_da_log.Clear()
 
             ' The name list ends at a line that is exactly one space; an empty line does not end
-            ' it.
-            While stringa <> " "
+            ' it. A file that ends before that line stops the list, and the rows then fail.
+            While stringa IsNot Nothing AndAlso stringa <> " "
 
                 lista_segnali_da_log.Add(stringa)
 
@@ -170,8 +170,8 @@ Friend Module DataloggerOutput
     Public Sub Export_as_csv(ByVal FileName As String, ByVal Matrix As Object, ByVal Frequency As Integer, ByVal Signals As ArrayList, ByVal Samples As Integer)
 
 
-        ' Any failure, including a Frequency of 0 or a non-array row, ends the export without a
-        ' message.
+        ' Any failure, including a Frequency of 0 or a non-array row, ends the export with the
+        ' error's message.
         Try
             Dim doc_output As New System.IO.StreamWriter(FileName)
             doc_output.WriteLine("ECU : " & IntX.ECU.identita.valore)
@@ -229,8 +229,8 @@ Friend Module DataloggerOutput
             doc_output.Close()
             doc_output = Nothing
 
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Logger info", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 
@@ -300,7 +300,8 @@ Friend Module DataloggerOutput
                 doc_output.WriteLine("<td>" & righe & "</td>")
 
                 ' Exactly Signals.Count + 2 cells are written per row, so each row needs at least
-                ' that many elements. A shorter row throws, and the empty Catch ends the export.
+                ' that many elements. A shorter row throws, and the Catch ends the export with a
+                ' message.
                 For j = 0 To Signals.Count + 1
                     doc_output.WriteLine("<td>" & riga(j) & "</td>")
 
@@ -313,9 +314,8 @@ Friend Module DataloggerOutput
             Next
             doc_output.WriteLine("</table>")
             doc_output.Close()
-        Catch
-
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Logger info", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub

@@ -54,12 +54,19 @@ Public Class UpdaterTests
             'what the check leaves when it finds one file of each kind newer on the server
             For Each tipo As String In {"program", "languages", "explorer"}
                 Membro(f, "data_ora_" & tipo & "_files_svr").Add("01/02/2030 10.15")
-                Membro(f, "CheckedListBox1").Items.Add(tipo, True)
+                Membro(f, "CheckedListBox1").Items.Add(tipo, False)
             Next
             Membro(f, "program_files_to_update").Add("RENTADEX.exe")
             Membro(f, "languages_files_to_update").Add("languages/Italiano.lng")
             Membro(f, "explorer_files_to_update").Add("explorer files/" & schema)
             Membro(f, "Btn_download").Enabled = True
+            'with every kind unchecked nothing is fetched and the form is left as it was
+            Membro(f, "Btn_download").PerformClick()
+            Assert.False(Membro(f, "downloading"))
+            Assert.True(Membro(f, "Btn_download").Enabled)
+            For i As Integer = 0 To 2
+                Membro(f, "CheckedListBox1").SetItemChecked(i, True)
+            Next
 
             Using chiudi_messaggi As New Timer With {.Interval = 200, .Enabled = True}
                 AddHandler chiudi_messaggi.Tick, Sub() ChiudiAltreForm(f)

@@ -43,4 +43,19 @@ Module Ambiente
         oggetto.GetType().GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oggetto, {argomenti})
     End Sub
 
+    ''' <summary>Runs an action while a timer closes the message boxes it shows; returns how many.</summary>
+    Public Function Messaggi(ByVal azione As Action) As Integer
+        Dim n As Integer
+        Using t As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler t.Tick, Sub()
+                                   For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
+                                       n += 1
+                                       m.Close()
+                                   Next
+                               End Sub
+            azione()
+        End Using
+        Return n
+    End Function
+
 End Module

@@ -163,6 +163,13 @@ Public Class FirmwareBatchCanTests
             Assert.Equal(New Byte() {0, 0}, Leggi(7, 1, 2))
             Scrivi(7, 23, 0, &HFD)
             Assert.True(Attendi(Function() c.Rx_mask.Text = "2024 / 0x7E8", 30), c.Rx_mask.Text)
+
+            ' A frequency box being cleared keeps the last interval; a fractional hex mask is refused.
+            c.Cmb_freq.Text = "250" : c.Cmb_freq.Text = "" : c.Cmb_freq.Text = "0"
+            Assert.Equal(250, c.ContSend.Interval)
+            c.Mask_dec_tx.Text = "16" : c.Mask_hex_tx.Text = "1.5"
+            ChiudendoMessaggi(Sub() Gestore(c, "Mask_hex_tx_LostFocus", EventArgs.Empty))
+            Assert.Equal("16", c.Mask_dec_tx.Text)
         Finally
             c.Close()
         End Try

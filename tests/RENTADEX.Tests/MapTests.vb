@@ -83,6 +83,66 @@ Public Class MapTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' The function box (Button9), absolute mode: with no selection a value is capped at 12,7 above
+    ''' each cell (byte 254) and one under the minimum (0,1) is raised to it with one message; a
+    ''' relative value on the selected petrol range stays within 255.
+    ''' </summary>
+    <Fact>
+    Public Sub FunctionBoxKeepsTheMapInItsRange()
+        Dim f As RentaDex_Chart = Editor()
+        Dim mappa As Byte() = Unita.array_mappa_base_gas
+        Try
+            f.Mappa.ClearSelection()
+            f.pet_start.Text = "" : f.pet_stop.Text = ""
+            f.TextBox6.Text = "30"
+            Assert.Equal(0, Messaggi(Sub() f.Button9.PerformClick()))
+            Assert.Equal({254, 177}, {CInt(mappa(0)), CInt(mappa(250))})
+            f.TextBox6.Text = "0,04"
+            Assert.Equal(1, Messaggi(Sub() f.Button9.PerformClick()))
+            Assert.Equal({128, 127, 123}, {CInt(mappa(0)), CInt(mappa(1)), CInt(mappa(5))})
+
+            For n As Integer = 20 To 30
+                mappa(n) = 250
+            Next
+            f.Mappa.Rows(2).Cells(0).Selected = True
+            f.Mappa.Rows(3).Cells(0).Selected = True
+            f.pet_start.Text = "2" : f.pet_stop.Text = "3"
+            f.TextBox6.Text = "+1"
+            Assert.Equal(0, Messaggi(Sub() f.Button9.PerformClick()))
+            Assert.Equal({255, 255, 127}, {CInt(mappa(20)), CInt(mappa(30)), CInt(mappa(1))})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The step fields compare as numbers (10 is not under 9); a slider box left with text that is
+    ''' no step keeps its slider following later values; an offset-mode cell that is no number
+    ''' shows 0,0 with a message and stores 129.
+    ''' </summary>
+    <Fact>
+    Public Sub StepFieldsSlidersAndBadCellsKeepTheEditorWorking()
+        Dim f As RentaDex_Chart = Editor()
+        Try
+            f.TextBox7.Text = "10" : f.TextBox11.Text = "9" : f.TextBox5.Text = "12"
+            Gestore(f, "TextBox7_LostFocus", EventArgs.Empty)
+            Assert.Equal({"10", "9", "12"}, {f.TextBox7.Text, f.TextBox11.Text, f.TextBox5.Text})
+
+            f.TextBox12.Text = "x" : f.TextBox12.Text = "-13"
+            f.TextBox13.Text = "x" : f.TextBox13.Text = "7"
+            Assert.Equal({-13, 7}, {f.TrackBar1.Value, f.TrackBar2.Value})
+
+            f.RadioButton2.Checked = True
+            f.Mappa.Rows(0).Cells(0).Value = "0,0"
+            Assert.Equal(1, Messaggi(Sub() f.Mappa.Rows(0).Cells(1).Value = "x"))
+            Assert.Equal({127, 129}, {CInt(Unita.array_mappa_base_gas(0)), CInt(Unita.array_mappa_base_gas(1))})
+            Assert.Equal("0,0", f.Mappa.Rows(0).Cells(1).Value)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function Matrice() As MatrixIntFrm
         Dim f As New MatrixIntFrm
         f.Show()

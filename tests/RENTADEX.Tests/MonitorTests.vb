@@ -93,6 +93,13 @@ Public Class MonitorTests
         Dim htm As String = File.ReadAllText(Path.Combine(Ambiente.Cartella, "Excel Logs", "prova.htm"))
         Assert.Equal(righe + 1, htm.Split({"<tr>"}, StringSplitOptions.None).Length - 1)
         Assert.Equal(righe, htm.Split({"<td>3000</td>" & Environment.NewLine & "<td>0,22</td>"}, StringSplitOptions.None).Length - 1)
+
+        ' A folder that is not there: each export tells its error.
+        For Each tipo As Integer In {1, 2}
+            monitor.SaveFile.FilterIndex = tipo
+            monitor.SaveFile.FileName = Path.Combine(Ambiente.Cartella, "manca", "prova")
+            Assert.Equal(1, Messaggi(Sub() Solleva(monitor.SaveFile, "FileOk", New CancelEventArgs())))
+        Next
     End Sub
 
 End Class
