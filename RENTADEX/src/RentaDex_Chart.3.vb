@@ -272,7 +272,7 @@ Partial Public Class RentaDex_Chart
             ' The point index is petrol times 10, so that example fills indices 20 to 30.
             For n = 1 To ((pet_stop.Text * 10) - (pet_start.Text * 10)) + 1
                 'Mappa base
-                Chart1.Value(0, (pet_start.Text * 10) + n - 1) = CDbl(gas_start.Text) + (n) * CDbl(coeff_angolare) + 0.1
+                Chart1.Value(0, (pet_start.Text * 10) + n - 1) = CDbl(gas_start.Text) + (n - 1) * CDbl(coeff_angolare)
             Next
         End If
         Chart1.Refresh()

@@ -244,8 +244,10 @@ Partial Public Class RentaDex_Chart
                             If Mappa.SelectedCells.Count > 0 Then 'valore singolo
 
                                 For cnt = pet_start.Text * 10 To pet_stop.Text * 10
-                                    valconv = (cnt / 100) * ARG1
-                                    IntX.array_mappa_base_gas(cnt) = IntX.array_mappa_base_gas(cnt) + valconv
+                                    valconv = IntX.array_mappa_base_gas(cnt) + (cnt / 100) * ARG1
+                                    If valconv > 255 Then valconv = 255
+                                    If valconv < 0 Then valconv = 0
+                                    IntX.array_mappa_base_gas(cnt) = valconv
                                 Next cnt
                                 aggiorna_griglia_da_mappabase()
                                 aggiorna_grafico_da_mappabase()

@@ -478,7 +478,7 @@ Public Module DECPRINT
         e.Graphics.DrawString(Mid(Report, LenLink + 1), FontData, Brushes.Black, rectSetup, textFormat)
 
         LenLink = LenLink + charsFitted
-
+        LenLink = 0
 
     End Sub
 End Module

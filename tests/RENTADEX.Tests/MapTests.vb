@@ -86,7 +86,8 @@ Public Class MapTests
     ''' <summary>
     ''' The function box (Button9), absolute mode: with no selection a value is capped at 12,7 above
     ''' each cell (byte 254) and one under the minimum (0,1) is raised to it with one message; a
-    ''' relative value on the selected petrol range stays within 255.
+    ''' relative value or percentage on the selected petrol range stays within 255; with the box
+    ''' empty, a line from petrol 2 (gas 2) to petrol 3 (gas 4) starts and ends on those points.
     ''' </summary>
     <Fact>
     Public Sub FunctionBoxKeepsTheMapInItsRange()
@@ -111,6 +112,14 @@ Public Class MapTests
             f.TextBox6.Text = "+1"
             Assert.Equal(0, Messaggi(Sub() f.Button9.PerformClick()))
             Assert.Equal({255, 255, 127}, {CInt(mappa(20)), CInt(mappa(30)), CInt(mappa(1))})
+            mappa(30) = 100
+            f.TextBox6.Text = "+50%"
+            Assert.Equal(0, Messaggi(Sub() f.Button9.PerformClick()))
+            Assert.Equal({255, 115}, {CInt(mappa(20)), CInt(mappa(30))})
+
+            f.TextBox6.Text = "" : f.gas_start.Text = "2" : f.gas_stop.Text = "4"
+            f.Button9.PerformClick()
+            Assert.Equal({127, 132, 137}, {CInt(mappa(20)), CInt(mappa(25)), CInt(mappa(30))})
         Finally
             f.Dispose()
         End Try
