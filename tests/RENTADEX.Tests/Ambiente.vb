@@ -48,7 +48,7 @@ Module Ambiente
         Dim n As Integer
         Using t As New Timer With {.Interval = 100, .Enabled = True}
             AddHandler t.Tick, Sub()
-                                   For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToArray()
+                                   For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToArray()
                                        n += 1
                                        m.Close()
                                    Next

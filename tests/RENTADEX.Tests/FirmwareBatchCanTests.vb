@@ -35,18 +35,6 @@ Public Class FirmwareBatchCanTests
         Threading.Thread.CurrentThread.CurrentCulture = cultura
     End Sub
 
-    ''' <summary>Runs an action while a timer answers the message boxes it shows.</summary>
-    Private Shared Sub ChiudendoMessaggi(ByVal azione As Action)
-        Using t As New Timer With {.Interval = 200, .Enabled = True}
-            AddHandler t.Tick, Sub()
-                                   For Each m As Form In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.GetType().Name.Contains("MessageBox")).ToArray()
-                                       m.Close()
-                                   Next
-                               End Sub
-            azione()
-        End Using
-    End Sub
-
     ''' <summary>One Intel HEX record.</summary>
     Private Shared Function Record(ByVal indirizzo As Integer, ByVal tipo As Byte, ByVal ParamArray dati() As Byte) As String
         Dim b As New List(Of Byte) From {CByte(dati.Length), CByte(indirizzo >> 8), CByte(indirizzo And 255), tipo}
@@ -106,7 +94,7 @@ Public Class FirmwareBatchCanTests
 
         Scrivi(7, 41, 0)
         b.OpenFile.FileName = script
-        ChiudendoMessaggi(Sub() Gestore(b, "OpenFile_FileOk", New CancelEventArgs(), b.OpenFile))
+        Messaggi(Sub() Gestore(b, "OpenFile_FileOk", New CancelEventArgs(), b.OpenFile))
         Assert.Equal(77, Leggi(7, 41)(0))
         Assert.True(b.IsDisposed)
 
@@ -125,7 +113,7 @@ Public Class FirmwareBatchCanTests
         b.process.Text = "init"
         b.parameters.Text = "off"
         Try
-            ChiudendoMessaggi(Sub() b.Button1.PerformClick())
+            Messaggi(Sub() b.Button1.PerformClick())
             Assert.False(Variabili_applicazione.InitMode)
             Assert.Equal("False", ChiaveUtente().GetValue("InitMode2").ToString())
         Finally
@@ -168,7 +156,7 @@ Public Class FirmwareBatchCanTests
             c.Cmb_freq.Text = "250" : c.Cmb_freq.Text = "" : c.Cmb_freq.Text = "0"
             Assert.Equal(250, c.ContSend.Interval)
             c.Mask_dec_tx.Text = "16" : c.Mask_hex_tx.Text = "1.5"
-            ChiudendoMessaggi(Sub() Gestore(c, "Mask_hex_tx_LostFocus", EventArgs.Empty))
+            Messaggi(Sub() Gestore(c, "Mask_hex_tx_LostFocus", EventArgs.Empty))
             Assert.Equal("16", c.Mask_dec_tx.Text)
         Finally
             c.Close()
